@@ -160,8 +160,7 @@ Public Class Radionics
         ToolStripManager.RenderMode = ToolStripManagerRenderMode.System
         Icon = My.Resources.Instrument_small
 
-        Dim test As Integer = 1
-        If test = 1 Then
+        If Environment.OSVersion.Platform = PlatformID.Win32NT Then
             ' Every path ends in a separator because file names are appended directly, for example
             ' Skinpfad & "ivory.jpg".
             Homepfad = "C:"
@@ -176,7 +175,7 @@ Public Class Radionics
             Sanjeevinipfad = Homepfad & "\Virtual_Radionic_Instrument\Picture\Sanjeevini\"
 
         Else
-            Homepfad = "/home/velrizo"
+            Homepfad = Environment.GetEnvironmentVariable("HOME")
             schaltzeichenpfad = Homepfad & "/Virtual_Radionic_Instrument/Picture/Devicepattern/"
             Bilderpfad = Homepfad & "/Virtual_Radionic_Instrument/Picture/"
             Knobpfad = Homepfad & "/Virtual_Radionic_Instrument/Picture/Knobs/"

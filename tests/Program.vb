@@ -1,0 +1,144 @@
+Imports System.Reflection
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Starts the program once, as its own start does (My.Application.Run, Radionics as the main form),
+''' on one UI thread with a temporary HOME that holds a copy of the data folder; each test runs its
+''' steps on that thread. Answers the modal message boxes and file dialogs that a step opens, from a
+''' WinForms timer, so that the tests go through the real menu handlers.
+''' </summary>
+Friend Module Program
+    Public ReadOnly Home As String = Path.Combine(Path.GetTempPath(), "vri-tests-" & Guid.NewGuid().ToString("N"))
+    ''' <summary>The texts of the message boxes answered so far.</summary>
+    Public ReadOnly Messages As New List(Of String)
+    Private ReadOnly answers As New Queue(Of Object)
+    Private WithEvents answerTimer As System.Windows.Forms.Timer
+    Private uiThread As Thread
+    Private running As Boolean
+    Private ReadOnly pending As New Concurrent.ConcurrentQueue(Of Action)
+
+    Public ReadOnly Property Forms As Virtual_Instrument.My.MyProject.MyForms
+        Get
+            Return Virtual_Instrument.My.MyProject.Forms
+        End Get
+    End Property
+
+    Public ReadOnly Property Settings As Virtual_Instrument.My.MySettings
+        Get
+            Return Virtual_Instrument.My.MySettings.Default
+        End Get
+    End Property
+
+    ''' <summary>The data folder, as the program finds it in HOME.</summary>
+    Public ReadOnly Property Data As String
+        Get
+            Return Path.Combine(Home, "Virtual_Radionic_Instrument")
+        End Get
+    End Property
+
+    ''' <summary>Runs a test's steps on the program's UI thread, starting the program first.</summary>
+    Public Sub Ui(ByVal steps As Action)
+        If uiThread Is Nothing Then Start()
+        Dim failure As Exception = Nothing
+        Dim done As New ManualResetEventSlim()
+        pending.Enqueue(Sub()
+                            Try
+                                steps()
+                            Catch ex As Exception
+                                failure = ex
+                            Finally
+                                answers.Clear()
+                                done.Set()
+                            End Try
+                        End Sub)
+        done.Wait()
+        If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
+    End Sub
+
+    Private Sub Start()
+        Dim source As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "Virtual_Radionic_Instrument"))
+        CopyFolder(source, Data)
+        Environment.SetEnvironmentVariable("HOME", Home)
+        uiThread = New Thread(Sub()
+                            ' The steps of the tests are taken from a timer of this thread, which the
+                            ' program's own message loop runs.
+                            Dim poll As New System.Windows.Forms.Timer With {.Interval = 20}
+                            AddHandler poll.Tick, Sub()
+                                                      Dim steps As Action = Nothing
+                                                      If running OrElse Forms.Radionics.Visible = False OrElse Not pending.TryDequeue(steps) Then Exit Sub
+                                                      running = True
+                                                      steps()
+                                                      running = False
+                                                  End Sub
+                            poll.Start()
+                            Virtual_Instrument.My.MyProject.Application.Run(New String() {})
+                        End Sub)
+        uiThread.SetApartmentState(ApartmentState.STA)
+        uiThread.IsBackground = True
+        uiThread.Start()
+    End Sub
+
+    Public Sub CopyFolder(ByVal source As String, ByVal target As String)
+        Directory.CreateDirectory(target)
+        For Each f As String In Directory.GetFiles(source)
+            File.Copy(f, Path.Combine(target, Path.GetFileName(f)), True)
+        Next
+        For Each d As String In Directory.GetDirectories(source)
+            CopyFolder(d, Path.Combine(target, Path.GetFileName(d)))
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Answers the next modal windows in turn: a DialogResult closes a message box or dialog with
+    ''' that result; a path is typed into a file dialog, or chosen in a folder dialog, and confirmed.
+    ''' </summary>
+    Public Sub Answer(ByVal ParamArray replies() As Object)
+        For Each reply As Object In replies
+            answers.Enqueue(reply)
+        Next
+        If answerTimer Is Nothing Then answerTimer = New System.Windows.Forms.Timer With {.Interval = 50}
+        answerTimer.Start()
+    End Sub
+
+    Private Sub answerTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles answerTimer.Tick
+        If answers.Count = 0 Then Exit Sub
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If Not (f.Modal AndAlso f.Visible) Then Continue For
+            Dim reply As Object = answers.Dequeue()
+            Dim dialog As Object = Field(f, "owner")
+            If TypeOf reply Is String AndAlso TypeOf dialog Is FolderBrowserDialog Then
+                CType(dialog, FolderBrowserDialog).SelectedPath = CStr(reply)
+                f.DialogResult = DialogResult.OK
+            ElseIf TypeOf reply Is String Then
+                CType(Field(dialog, "fileNameComboBox"), ComboBox).Text = CStr(reply)
+                CType(Field(dialog, "openSaveButton"), Button).PerformClick()
+            Else
+                Messages.Add(CStr(Field(f, "msgbox_text")))
+                f.DialogResult = CType(reply, DialogResult)
+            End If
+            Exit Sub
+        Next
+    End Sub
+
+    Private Function Field(ByVal target As Object, ByVal name As String) As Object
+        If target Is Nothing Then Return Nothing
+        Dim t As Type = target.GetType()
+        Do While t IsNot Nothing
+            Dim info As FieldInfo = t.GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
+            If info IsNot Nothing Then Return info.GetValue(target)
+            t = t.BaseType
+        Loop
+        Return Nothing
+    End Function
+
+    ''' <summary>Lets the UI thread work for the given time, as the program's own waits do.</summary>
+    Public Sub Pump(ByVal milliseconds As Integer)
+        Dim until As Date = Now.AddMilliseconds(milliseconds)
+        Do While Now < until
+            Application.DoEvents()
+            Thread.Sleep(10)
+        Loop
+    End Sub
+End Module
