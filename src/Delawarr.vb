@@ -159,7 +159,145 @@ Public Class Delawarr
         Next
     End Sub
 
+    '-----------------------Program mode: the treatment table runs by itself-----------------------
+    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
+        program_running = Not program_running
+        If program_running Then
+            Button10.Text = Systemmeldung(12)
+            Controltimer.Interval = 1000
+        Else
+            Button10.Text = Systemmeldung(11)
+        End If
+        Controltimer.Enabled = program_running
+    End Sub
+
+    ''' <summary>
+    ''' Runs the first due row of the table. The timer is paused meanwhile, since the Peggotty board,
+    ''' the Sanjeevini cards and a homoeopathic well wait inside, pumping messages.
+    ''' </summary>
+    Private Sub Controltimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Controltimer.Tick
+        Controltimer.Enabled = False
+        Dim row As Integer = 1
+        Do While row <= UBound(Treatments, 1) AndAlso Treatments(row, 2) <> ""
+            If Treatment_due(row) Then
+                run_treatment(row)
+                Exit Do
+            End If
+            row = row + 1
+        Loop
+        If Button10.Text = Systemmeldung(12) Then Controltimer.Enabled = True
+    End Sub
+
+    ''' <summary>
+    ''' Due: repetitions (column 7) left, an empty value counting as one run; the next time (column
+    ''' 10) empty or past; for a well treatment, its well (column 15) 1 to 7 and not running.
+    ''' </summary>
+    Private Function Treatment_due(ByVal row As Integer) As Boolean
+        Dim repetitions As Double = 1
+        If Treatments(row, 7) <> "" Then repetitions = Val(Treatments(row, 7))
+        If repetitions < 1 Then Return False
+        If Treatments(row, 10) <> "" AndAlso Not (IsDate(Treatments(row, 10)) AndAlso CDate(Treatments(row, 10)) <= Now) Then Return False
+        If Treatments(row, 9) = "Peggotty" Or Treatments(row, 9) = "Sanjeevini" Then Return True
+        Dim wellnumber As Double = Val(Treatments(row, 15))
+        Return wellnumber >= 1 And wellnumber <= 7 AndAlso Devicepattern.Well_Timer(CInt(wellnumber)).Enabled = False
+    End Function
+
+    Private Sub run_treatment(ByVal row As Integer)
+        Dim repetitions As Double = 1
+        If Treatments(row, 7) <> "" Then repetitions = Val(Treatments(row, 7))
+        Treatments(row, 7) = CStr(repetitions - 1)
+        Treatments(row, 10) = CStr(Now.AddHours(Val(Treatments(row, 8))))
+
+        Dim rate As String = Treatments(row, 2), name As String = Treatments(row, 14), colour As String = Treatments(row, 6)
+        Select Case Treatments(row, 9)
+            Case "Peggotty"
+                Peggotty.Show()
+                Peggotty.Set_Pegrate(rate, name, colour)
+            Case "Sanjeevini"
+                Sanjeevini.Sanjeevini_Treatment(rate, name, colour)
+            Case Else
+                Dim wellnumber As Integer = CInt(Val(Treatments(row, 15)))
+                Select Case Treatments(row, 9)
+                    Case "44" : RadioButton1.Checked = True
+                    Case "12" : RadioButton3.Checked = True
+                    Case "336" : RadioButton4.Checked = True
+                    Case Else : RadioButton2.Checked = True
+                End Select
+                whitecolour.Checked = True
+                For c As Integer = 0 To 7
+                    If Array.IndexOf(colournames(c), colour) >= 0 Then colourbutton(c).Checked = True
+                Next
+                TextBox1.Text = rate
+                If RadioButton1.Checked Then Set_RadRate_Base44()
+                If RadioButton2.Checked Then Set_RadRate_Base10()
+                If RadioButton3.Checked Then Set_RadRate_Base12()
+                If RadioButton4.Checked Then Set_RadRate_Base336()
+                Delawarr_well(wellnumber).Text = name
+                Delawarr_well(wellnumber).Visible = True
+                Devicepattern.loadwell(wellnumber)
+        End Select
+    End Sub
+
+    '-----------------------Treatments from the client sheets--------------------------------------
+    ''' <summary>
+    ''' Goes through the .ods sheets in the client folder and the folders under it. Mode 1 appends
+    ''' their unmarked rows to the table, mode 2 writes them as the USB transfer file VRI.out, mode 0
+    ''' only marks them as done and mode 3 clears the marks.
+    ''' </summary>
     Public Sub auto_collect_treatments(ByVal mode As Integer)
+        Dim run As Boolean = Controltimer.Enabled
+        Controltimer.Enabled = False
+        Dim folders() As String = Collector.GetDirectories(My.Settings.startpath, "*.*", IO.SearchOption.AllDirectories)
+        If folders Is Nothing Then
+            Controltimer.Enabled = run
+            Exit Sub
+        End If
+        Dim sheets As New List(Of String)
+        For Each folder As String In New String() {My.Settings.startpath}.Concat(folders)
+            sheets.AddRange(Collector.GetFiles(folder, "*.ods", IO.SearchOption.TopDirectoryOnly))
+        Next
+
+        Dim collected(1000, 15) As String
+        Dim target As Integer = 1
+        If mode = 1 Then
+            bereinigen()
+            Do While Treatments(target, 2) <> ""
+                target = target + 1
+            Loop
+        End If
+        Collector.Show()
+        Collector.ProgressBar1.Maximum = Math.Max(sheets.Count, 1)
+        For s As Integer = 0 To sheets.Count - 1
+            Collector.Label2.Text = IO.Path.GetFileName(sheets(s))
+            Collector.ProgressBar1.Value = s + 1
+            Collector.Refresh()
+            Dim rows As Object = Collector.Treatments_from_Sheet("file:///" & Replace(sheets(s), "\", "/"), mode)
+            Dim r As Integer = 0
+            Do While (mode = 1 Or mode = 2) AndAlso r <= UBound(rows, 1) AndAlso rows(r, 2) <> ""
+                For col As Integer = 0 To 15
+                    If mode = 1 Then Treatments(target, col) = rows(r, col) Else collected(target, col) = rows(r, col)
+                Next
+                target = target + 1
+                r = r + 1
+            Loop
+        Next
+        Collector.Hide()
+
+        If mode = 1 Then
+            bereinigen()
+            MsgBox(Systemmeldung(16), MsgBoxStyle.Information, "Input")
+        End If
+        If mode = 2 Then
+            Radionics.FolderBrowserDialog1.ShowDialog()
+            Try
+                FileOpen(1, IO.Path.Combine(Radionics.FolderBrowserDialog1.SelectedPath, "VRI.out"), OpenMode.Binary)
+                FilePutObject(1, collected)
+            Catch
+                MsgBox("Storing file failed - invalid location?", MsgBoxStyle.Critical, "Error")
+            End Try
+            FileClose(1)
+        End If
+        Controltimer.Enabled = run
     End Sub
 
 End Class

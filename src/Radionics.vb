@@ -290,15 +290,28 @@ Public Class Radionics
     Private Sub ContentsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ManualToolStripMenuItem.Click
         Try
             If language = "english" Then
-                Process.Start(Manualpfad & "Virtual Radionic Instrument Handbook.pdf")
+                Open_document(Manualpfad & "Virtual Radionic Instrument Handbook.pdf")
             ElseIf language = "deutsch" Then
-                Process.Start(Manualpfad & "Virtual Radionic Instrument Handbuch.pdf")
+                Open_document(Manualpfad & "Virtual Radionic Instrument Handbuch.pdf")
             Else
-                Process.Start(Manualpfad & "Virtual Radionic Instrument Handbook.pdf")
+                Open_document(Manualpfad & "Virtual Radionic Instrument Handbook.pdf")
             End If
         Catch
             MsgBox("No Handbook found / Handbuch nicht gefunden", MsgBoxStyle.Exclamation, "Error")
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Hands a document to the desktop's opener: on Windows the program of its file type, elsewhere
+    ''' xdg-open. A missing document throws, as Process.Start does.
+    ''' </summary>
+    Private Sub Open_document(ByVal document As String)
+        If Environment.OSVersion.Platform = PlatformID.Win32NT Then
+            Process.Start(document)
+        Else
+            If Not File.Exists(document) Then Throw New FileNotFoundException(document)
+            Process.Start("xdg-open", """" & document & """")
+        End If
     End Sub
 
     ''' <summary>
@@ -334,23 +347,23 @@ Public Class Radionics
                 If language = "english" Then
                     startInfo = New ProcessStartInfo(Patientspfad & "Analysis-Document-english.ods")
                     startInfo.WindowStyle = ProcessWindowStyle.Maximized
-                    Process.Start(Patientspfad & "Analysis-Document-english.ods")
+                    Open_document(Patientspfad & "Analysis-Document-english.ods")
                 ElseIf language = "deutsch" Then
                     startInfo = New ProcessStartInfo(Patientspfad & "Analyse-Dokument-deutsch.ods")
                     startInfo.WindowStyle = ProcessWindowStyle.Maximized
-                    Process.Start(Patientspfad & "Analyse-Dokument-deutsch.ods")
+                    Open_document(Patientspfad & "Analyse-Dokument-deutsch.ods")
                 ElseIf language = "espanol" Or language = "francais" Or language = "italian" Then
                     startInfo = New ProcessStartInfo(Patientspfad & "Analysis-Document-english.ods")
                     startInfo.WindowStyle = ProcessWindowStyle.Maximized
-                    Process.Start(Patientspfad & "Analysis-Document-english.ods")
+                    Open_document(Patientspfad & "Analysis-Document-english.ods")
                 ElseIf language = "italian" Then
                     startInfo = New ProcessStartInfo(Patientspfad & "Analysis-Document-english.ods")
                     startInfo.WindowStyle = ProcessWindowStyle.Maximized
-                    Process.Start(Patientspfad & "Analysis-Document-english.ods")
+                    Open_document(Patientspfad & "Analysis-Document-english.ods")
                 ElseIf language = "french" Then
                     startInfo = New ProcessStartInfo(Patientspfad & "Analysis-Document-english.ods")
                     startInfo.WindowStyle = ProcessWindowStyle.Maximized
-                    Process.Start(Patientspfad & "Analysis-Document-english.ods")
+                    Open_document(Patientspfad & "Analysis-Document-english.ods")
                 Else
                     Winname = vbNullString
                     Winhandle = FindWindow(Winname, "openoffice")
@@ -363,10 +376,12 @@ Public Class Radionics
                 startInfo = New ProcessStartInfo(Patientspfad & "Analysis-Dokument_RA.ods")
                 startInfo.WindowStyle = ProcessWindowStyle.Maximized
 
-                Process.Start(Patientspfad & "Analysis-Dokument_RA.ods")
+                Open_document(Patientspfad & "Analysis-Dokument_RA.ods")
                 Winname = vbNullString
-                Winhandle = FindWindow(Winname, "openoffice")
-                SetFocusAPI(Winhandle)
+                If Environment.OSVersion.Platform = PlatformID.Win32NT Then
+                    Winhandle = FindWindow(Winname, "openoffice")
+                    SetFocusAPI(Winhandle)
+                End If
 
             Catch
                 ' If the association sheet cannot be opened, the setting is switched off, so the
@@ -380,11 +395,11 @@ Public Class Radionics
     Private Sub ToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DowsingChartToolStripMenuItem.Click
         Try
             If language = "english" Then
-                Process.Start(Manualpfad & "Dowsing_Chart_english.pdf")
+                Open_document(Manualpfad & "Dowsing_Chart_english.pdf")
             ElseIf language = "deutsch" Then
-                Process.Start(Manualpfad & "Dowsing_Chart_deutsch.pdf")
+                Open_document(Manualpfad & "Dowsing_Chart_deutsch.pdf")
             Else
-                Process.Start(Manualpfad & "Dowsing_Chart_english.pdf")
+                Open_document(Manualpfad & "Dowsing_Chart_english.pdf")
             End If
         Catch
 
@@ -484,10 +499,10 @@ Public Class Radionics
                 If Mid(stringa, i, 1) = Komma Then j = j + 1
             Next
 
-            ' Fewer than 13 separators in the header switches to the other separator. ";" becomes
-            ' "," and anything else becomes ";". For example, a semicolon-locale file whose header
-            ' holds 12 or fewer semicolons is split on commas.
-            If j < 13 Then
+            ' Fewer than 9 separators in the header, the fewest that a saved header holds, switch to the
+            ' other separator. ";" becomes "," and anything else becomes ";". For example, a file saved
+            ' with commas is split on commas under a semicolon locale.
+            If j < 9 Then
                 If Komma = ";" Then Komma = "," Else Komma = ";"
             End If
             astr = Split(stringa, Komma)
@@ -794,9 +809,9 @@ Public Class Radionics
         Try
             FolderBrowserDialog1.ShowDialog()
             select_directory = FolderBrowserDialog1.SelectedPath
-            ' A backslash is appended unless the path already ends in one, so a drive root such as
-            ' "E:\" is kept as it is.
-            If Mid(select_directory, Len(select_directory), 1) <> "\" Then select_directory = select_directory & "\"
+            ' The system's separator is appended unless the path already ends in one, so a drive root
+            ' such as "E:\" is kept as it is.
+            If Mid(select_directory, Len(select_directory), 1) <> IO.Path.DirectorySeparatorChar Then select_directory = select_directory & IO.Path.DirectorySeparatorChar
             FileOpen(1, select_directory & "VRI.out", OpenMode.Binary)
             FilePutObject(1, Treatments)
         Catch

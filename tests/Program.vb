@@ -16,6 +16,7 @@ Friend Module Program
     Private ReadOnly answers As New Queue(Of Object)
     Private WithEvents answerTimer As System.Windows.Forms.Timer
     Private uiThread As Thread
+    Private unanswered As Date?
     Private running As Boolean
     Private ReadOnly pending As New Concurrent.ConcurrentQueue(Of Action)
 
@@ -73,6 +74,8 @@ Friend Module Program
                                                       running = False
                                                   End Sub
                             poll.Start()
+                            answerTimer = New System.Windows.Forms.Timer With {.Interval = 50}
+                            answerTimer.Start()
                             Virtual_Instrument.My.MyProject.Application.Run(New String() {})
                         End Sub)
         uiThread.SetApartmentState(ApartmentState.STA)
@@ -98,14 +101,25 @@ Friend Module Program
         For Each reply As Object In replies
             answers.Enqueue(reply)
         Next
-        If answerTimer Is Nothing Then answerTimer = New System.Windows.Forms.Timer With {.Interval = 50}
-        answerTimer.Start()
     End Sub
 
+    ''' <summary>
+    ''' A modal window that no answer waits for is closed after five seconds, its text kept in
+    ''' Messages, so that a test fails instead of hanging.
+    ''' </summary>
     Private Sub answerTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles answerTimer.Tick
-        If answers.Count = 0 Then Exit Sub
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             If Not (f.Modal AndAlso f.Visible) Then Continue For
+            If answers.Count = 0 Then
+                If unanswered Is Nothing Then unanswered = Now
+                If Now > unanswered.Value.AddSeconds(5) Then
+                    Messages.Add("unanswered: " & f.Text & " " & CStr(Field(f, "msgbox_text")))
+                    f.DialogResult = DialogResult.Cancel
+                    unanswered = Nothing
+                End If
+                Exit Sub
+            End If
+            unanswered = Nothing
             Dim reply As Object = answers.Dequeue()
             Dim dialog As Object = Field(f, "owner")
             If TypeOf reply Is String AndAlso TypeOf dialog Is FolderBrowserDialog Then

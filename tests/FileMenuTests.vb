@@ -1,0 +1,56 @@
+Public Class FileMenuTests
+    <Fact>
+    Public Sub Instrument_status_saves_and_loads_the_table()
+        Ui(Sub()
+               Dim file As String = Path.Combine(Data, "Treatments", "status")
+               Rows(Row("1", "Anna", "123"), Row("2", "Ben", "456"))
+               Answer(file)
+               Forms.Radionics.SaveInstrumentStatusToolStripMenuItem.PerformClick()
+               Assert.True(IO.File.Exists(file & ".trm"))
+               Rows(Row("3", "Carl", "789"))
+               Answer(file & ".trm")
+               Forms.Radionics.LoadInstrumentStatusToolStripMenuItem.PerformClick()
+               Assert.Equal("123 456", Rates())
+               Assert.Equal("Ben", Treatments(2, 14))
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub A_file_that_is_not_a_status_file_says_so()
+        Ui(Sub()
+               Dim file As String = Path.Combine(Data, "Treatments", "plain.trm")
+               IO.File.WriteAllText(file, "not a table")
+               Messages.Clear()
+               Answer(file, DialogResult.OK)
+               Forms.Radionics.LoadInstrumentStatusToolStripMenuItem.PerformClick()
+               Assert.Equal({Systemmeldung(1)}, Messages)
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Reset_and_Exit_ask_first_and_No_or_Cancel_keep_the_program()
+        Ui(Sub()
+               Messages.Clear()
+               Answer(DialogResult.No)
+               Forms.Radionics.ResetInstrumentToolStripMenuItem1.PerformClick()
+               Answer(DialogResult.Cancel)
+               Forms.Radionics.ExitToolStripMenuItem1.PerformClick()
+               Assert.Equal({Systemmeldung(9), Systemmeldung(10)}, Messages)
+               Assert.True(Forms.Radionics.Visible)
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub View_brings_the_chosen_panel_to_the_front()
+        Ui(Sub()
+               Dim main As Radionics = Forms.Radionics
+               Dim client As MdiClient = main.Controls.OfType(Of MdiClient).First()
+               main.InteriorToolStripMenuItem.PerformClick()
+               Assert.Same(Forms.Devicepattern, client.Controls(0))
+               Assert.True(main.InteriorToolStripMenuItem.Checked And Not main.FrontPanelToolStripMenuItem.Checked)
+               main.FrontPanelToolStripMenuItem.PerformClick()
+               Assert.Same(Forms.Delawarr, client.Controls(0))
+               Assert.True(main.FrontPanelToolStripMenuItem.Checked And Not main.InteriorToolStripMenuItem.Checked)
+           End Sub)
+    End Sub
+End Class
