@@ -39,6 +39,13 @@ Friend Module Program
         End Get
     End Property
 
+    ''' <summary>The file in which the desktop's opener notes each document handed to it.</summary>
+    Public ReadOnly Property Opened As String
+        Get
+            Return Path.Combine(Home, "opened.txt")
+        End Get
+    End Property
+
     ''' <summary>Runs a test's steps on the program's UI thread, starting the program first.</summary>
     Public Sub Ui(ByVal steps As Action)
         If uiThread Is Nothing Then Start()
@@ -62,6 +69,14 @@ Friend Module Program
         Dim source As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "Virtual_Radionic_Instrument"))
         CopyFolder(source, Data)
         Environment.SetEnvironmentVariable("HOME", Home)
+        ' The desktop's opener: a script that notes the documents handed to it.
+        Dim opener As String = Path.Combine(Directory.CreateDirectory(Path.Combine(Home, "bin")).FullName, "xdg-open")
+        IO.File.WriteAllText(opener, "#!/bin/sh" & vbLf & "echo ""$1"" >> """ & Opened & """" & vbLf)
+        Process.Start("chmod", "+x """ & opener & """").WaitForExit()
+        Environment.SetEnvironmentVariable("PATH", Path.GetDirectoryName(opener) & ":" & Environment.GetEnvironmentVariable("PATH"))
+        ' The user of the tests has the advanced functions on.
+        Settings.advanced = True
+        Settings.Save()
         uiThread = New Thread(Sub()
                             ' The steps of the tests are taken from a timer of this thread, which the
                             ' program's own message loop runs.
@@ -134,6 +149,10 @@ Friend Module Program
             End If
             Exit Sub
         Next
+    End Sub
+
+    Public Sub Click(ByVal box As CheckBox)
+        GetType(CheckBox).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(box, {EventArgs.Empty})
     End Sub
 
     Private Function Field(ByVal target As Object, ByVal name As String) As Object
