@@ -228,10 +228,14 @@ Public Class Delawarr
                     If Array.IndexOf(colournames(c), colour) >= 0 Then colourbutton(c).Checked = True
                 Next
                 TextBox1.Text = rate
-                If RadioButton1.Checked Then Set_RadRate_Base44()
-                If RadioButton2.Checked Then Set_RadRate_Base10()
-                If RadioButton3.Checked Then Set_RadRate_Base12()
-                If RadioButton4.Checked Then Set_RadRate_Base336()
+                ' A rate with a potency sets the dials in loadwell's homoeopathic path; setting them
+                ' twice without a pause throws under Mono, whose dials still load the first images.
+                If InStr(Replace(rate, "X", "D"), "D") = 0 Then
+                    If RadioButton1.Checked Then Set_RadRate_Base44()
+                    If RadioButton2.Checked Then Set_RadRate_Base10()
+                    If RadioButton3.Checked Then Set_RadRate_Base12()
+                    If RadioButton4.Checked Then Set_RadRate_Base336()
+                End If
                 Delawarr_well(wellnumber).Text = name
                 Delawarr_well(wellnumber).Visible = True
                 Devicepattern.loadwell(wellnumber)

@@ -54,6 +54,11 @@ Public Class Devicepattern
         well_box(7) = wellbox7
         well_box(8) = wellboxarea1
         well_box(9) = wellboxarea2
+        ' The well boxes load their skins at once: under Mono a second picture that arrives while the
+        ' first still loads, as in area mode, throws.
+        For Each box As PictureBox In well_box.Skip(1)
+            box.WaitOnLoad = True
+        Next
         '--------Timer-Array 
         Well_Timer(1) = Timer1
         Timer1.Tag = "1"

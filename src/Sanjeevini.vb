@@ -4,6 +4,8 @@ Public Partial Class Sanjeevini
    
     Private Sub Sanjeevini_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.BackgroundImage = Backwood
+        ' Each card loads at once: under Mono a card that arrives while ds000.jpg still loads throws.
+        PictureBox1.WaitOnLoad = True
         Santimer.Enabled = False
         santick = 0
     End Sub

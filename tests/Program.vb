@@ -151,6 +151,19 @@ Friend Module Program
         Next
     End Sub
 
+    ''' <summary>Raises a timer's Tick, as its interval does.</summary>
+    Public Sub Tick(ByVal timer As System.Windows.Forms.Timer)
+        GetType(System.Windows.Forms.Timer).GetMethod("OnTick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(timer, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Runs a step each time the UI thread's timers tick, while the program waits in its own loop.</summary>
+    Public Function Meanwhile(ByVal stepRun As Action) As System.Windows.Forms.Timer
+        Dim timer As New System.Windows.Forms.Timer With {.Interval = 20}
+        AddHandler timer.Tick, Sub() stepRun()
+        timer.Start()
+        Return timer
+    End Function
+
     Public Sub Click(ByVal box As CheckBox)
         GetType(CheckBox).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(box, {EventArgs.Empty})
     End Sub
