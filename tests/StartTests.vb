@@ -1,15 +1,39 @@
 Public Class StartTests
     <Fact>
-    Public Sub Start_opens_both_panels_in_the_stored_language()
+    Public Sub Start_opens_both_panels_with_the_skins_in_the_stored_language()
         Ui(Sub()
                Dim main As Radionics = Forms.Radionics
-               Assert.True(Forms.Delawarr.Visible)
-               Assert.True(Forms.Devicepattern.Visible)
+               Assert.True(Forms.Delawarr.Visible And Forms.Devicepattern.Visible)
                Assert.Same(main, Forms.Delawarr.MdiParent)
+               Assert.Same(main, Forms.Devicepattern.MdiParent)
+               Assert.Equal("english", Settings.Language)
                Assert.Equal("Program", main.Programmenu.Text)
                Assert.Equal("Start Program", Systemmeldung(11))
-               Assert.NotNull(Backleather)
                Assert.Same(Backleather, Forms.Delawarr.BackgroundImage)
+               Assert.Same(Backwood, Forms.Devicepattern.BackgroundImage)
+               Assert.Equal(Path.Combine(Data, "Picture", "Skin_Default") & "/", Skinpfad)
+               Assert.Equal(D00, Delawarr_dial(12).ImageLocation)
+               language = "deutsch"
+               main.set_language_radionics()
+               Assert.Equal("Programm", main.Programmenu.Text)
+               Assert.Equal("Start Programm", Systemmeldung(11))
+               language = "english"
+               main.set_language_radionics()
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub A_licence_pair_that_does_not_match_falls_back_to_the_trial_user_at_level_0()
+        Ui(Sub()
+               Dim main As Radionics = Forms.Radionics
+               Dim trialName As String = Settings.Name, trialNumber As String = Settings.Licencenumber
+               Assert.Equal("Limited Trial User", trialName)
+               Assert.Equal(0, main.CheckLisence(trialNumber, trialName))
+               Assert.Equal(0, main.CheckLisence(trialNumber, "Someone Else"))
+               Assert.Equal("Limited Trial User", Settings.Name)
+               Assert.Equal(trialNumber, Settings.Licencenumber)
+               Assert.Equal(0, main.CheckLisence("not base64 at all", "Someone Else"))
+               Assert.Equal(0, complexity)
            End Sub)
     End Sub
 End Class
