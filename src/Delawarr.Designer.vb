@@ -382,7 +382,8 @@ Partial Class Delawarr
         Me.Button10.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Button10.Location = New System.Drawing.Point(275, 400)
         Me.Button10.Size = New System.Drawing.Size(245, 50)
-        Me.Button10.UseVisualStyleBackColor = True
+        Me.Button10.BackColor = System.Drawing.SystemColors.Control
+        Me.Button10.ForeColor = System.Drawing.SystemColors.ControlText
         Me.Button10.Name = "Button10"
         '
         'Dummy
@@ -400,6 +401,7 @@ Partial Class Delawarr
         Me.area1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
         Me.area1.TabStop = False
         Me.area1.Name = "area1"
+        Me.area1.WaitOnLoad = True
         '
         'area2
         '
@@ -408,6 +410,7 @@ Partial Class Delawarr
         Me.area2.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
         Me.area2.TabStop = False
         Me.area2.Name = "area2"
+        Me.area2.WaitOnLoad = True
         '
         'light1
         '
@@ -417,6 +420,7 @@ Partial Class Delawarr
         Me.light1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.light1.TabStop = False
         Me.light1.Name = "light1"
+        Me.light1.WaitOnLoad = True
         '
         'patch1
         '
@@ -426,6 +430,7 @@ Partial Class Delawarr
         Me.patch1.TabStop = False
         Me.patch1.Visible = False
         Me.patch1.Name = "patch1"
+        Me.patch1.WaitOnLoad = True
         '
         'wellname1
         '
@@ -444,6 +449,7 @@ Partial Class Delawarr
         Me.light2.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.light2.TabStop = False
         Me.light2.Name = "light2"
+        Me.light2.WaitOnLoad = True
         '
         'patch2
         '
@@ -453,6 +459,7 @@ Partial Class Delawarr
         Me.patch2.TabStop = False
         Me.patch2.Visible = False
         Me.patch2.Name = "patch2"
+        Me.patch2.WaitOnLoad = True
         '
         'wellname2
         '
@@ -471,6 +478,7 @@ Partial Class Delawarr
         Me.light3.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.light3.TabStop = False
         Me.light3.Name = "light3"
+        Me.light3.WaitOnLoad = True
         '
         'patch3
         '
@@ -480,6 +488,7 @@ Partial Class Delawarr
         Me.patch3.TabStop = False
         Me.patch3.Visible = False
         Me.patch3.Name = "patch3"
+        Me.patch3.WaitOnLoad = True
         '
         'wellname3
         '
@@ -498,6 +507,7 @@ Partial Class Delawarr
         Me.light4.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.light4.TabStop = False
         Me.light4.Name = "light4"
+        Me.light4.WaitOnLoad = True
         '
         'patch4
         '
@@ -507,6 +517,7 @@ Partial Class Delawarr
         Me.patch4.TabStop = False
         Me.patch4.Visible = False
         Me.patch4.Name = "patch4"
+        Me.patch4.WaitOnLoad = True
         '
         'wellname4
         '
@@ -525,6 +536,7 @@ Partial Class Delawarr
         Me.light5.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.light5.TabStop = False
         Me.light5.Name = "light5"
+        Me.light5.WaitOnLoad = True
         '
         'patch5
         '
@@ -534,6 +546,7 @@ Partial Class Delawarr
         Me.patch5.TabStop = False
         Me.patch5.Visible = False
         Me.patch5.Name = "patch5"
+        Me.patch5.WaitOnLoad = True
         '
         'wellname5
         '
@@ -552,6 +565,7 @@ Partial Class Delawarr
         Me.light6.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.light6.TabStop = False
         Me.light6.Name = "light6"
+        Me.light6.WaitOnLoad = True
         '
         'patch6
         '
@@ -561,6 +575,7 @@ Partial Class Delawarr
         Me.patch6.TabStop = False
         Me.patch6.Visible = False
         Me.patch6.Name = "patch6"
+        Me.patch6.WaitOnLoad = True
         '
         'wellname6
         '
@@ -579,6 +594,7 @@ Partial Class Delawarr
         Me.light7.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.light7.TabStop = False
         Me.light7.Name = "light7"
+        Me.light7.WaitOnLoad = True
         '
         'patch7
         '
@@ -588,6 +604,7 @@ Partial Class Delawarr
         Me.patch7.TabStop = False
         Me.patch7.Visible = False
         Me.patch7.Name = "patch7"
+        Me.patch7.WaitOnLoad = True
         '
         'wellname7
         '
@@ -606,6 +623,7 @@ Partial Class Delawarr
         Me.light8.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.light8.TabStop = False
         Me.light8.Name = "light8"
+        Me.light8.WaitOnLoad = True
         '
         'patch8
         '
@@ -615,6 +633,7 @@ Partial Class Delawarr
         Me.patch8.TabStop = False
         Me.patch8.Visible = False
         Me.patch8.Name = "patch8"
+        Me.patch8.WaitOnLoad = True
         '
         'wellname8
         '
@@ -633,6 +652,7 @@ Partial Class Delawarr
         Me.light9.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.light9.TabStop = False
         Me.light9.Name = "light9"
+        Me.light9.WaitOnLoad = True
         '
         'patch9
         '
@@ -642,6 +662,7 @@ Partial Class Delawarr
         Me.patch9.TabStop = False
         Me.patch9.Visible = False
         Me.patch9.Name = "patch9"
+        Me.patch9.WaitOnLoad = True
         '
         'wellname9
         '
@@ -727,7 +748,8 @@ Partial Class Delawarr
         Me.Name = "Delawarr"
         Me.ShowIcon = False
         Me.Text = "Front-panel"
-        Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
+        Me.Location = New System.Drawing.Point(0, 0)
         Me.Basebox.ResumeLayout(False)
         Me.Colourbox.ResumeLayout(False)
         Me.Potentizerbox.ResumeLayout(False)

@@ -816,7 +816,6 @@ Partial Class Devicepattern
         Me.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
         Me.Name = "Devicepattern"
         Me.ShowIcon = False
-        Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
         CType(Me.wellbox7, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.wellbox6, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.Wellbox5, System.ComponentModel.ISupportInitialize).EndInit()

@@ -53,6 +53,8 @@ Friend Module Program
         Dim done As New ManualResetEventSlim()
         pending.Enqueue(Sub()
                             Try
+                                ' The pictures of the test before load first, as they would at a user's pace.
+                                Pump(150)
                                 steps()
                             Catch ex As Exception
                                 failure = ex
