@@ -54,3 +54,34 @@ Public Class FileMenuTests
            End Sub)
     End Sub
 End Class
+
+Public Class ExitTests
+    ''' <summary>
+    ''' OK ends the process, so the program runs here as a process of its own, on a display of its
+    ''' own, and xdotool clicks File > Exit and presses Enter in the prompt.
+    ''' </summary>
+    <Fact>
+    Public Sub Exit_OK_saves_the_settings_writes_Autosave_and_ends_the_program()
+        Dim childHome As String = Path.Combine(Path.GetTempPath(), "vri-exit-" & Guid.NewGuid().ToString("N"))
+        CopyFolder(Source, Path.Combine(childHome, "Virtual_Radionic_Instrument"))
+        Dim script As String = Path.Combine(childHome, "exit.sh")
+        IO.File.WriteAllText(script, String.Join(vbLf,
+            "mono """ & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "VirtualInstrument.exe") & """ &",
+            "w=$(xdotool search --sync --name 'The Virtual Radionic Instrument' | head -1)",
+            "sleep 4",
+            "xdotool mousemove --window $w 51 13 click 1",
+            "sleep 1",
+            "xdotool mousemove --window $w 63 117 click 1",
+            "m=$(xdotool search --sync --name 'Shut down' | head -1)",
+            "sleep 1",
+            "xdotool windowfocus $m key Return",
+            "wait $!") & vbLf)
+        Dim run As New ProcessStartInfo("timeout", "120 xvfb-run -a -s ""-screen 0 1280x800x24"" bash """ & script & """") With {.UseShellExecute = False}
+        run.EnvironmentVariables("HOME") = childHome
+        Process.Start(run).WaitForExit()
+        Assert.True(IO.File.Exists(Path.Combine(childHome, "Virtual_Radionic_Instrument", "Picture", "Autosave.trm")))
+        Dim config As String = Directory.GetFiles(Path.Combine(childHome, ".local"), "user.config", SearchOption.AllDirectories).Single()
+        Assert.Contains("<value>english</value>", IO.File.ReadAllText(config))
+        Directory.Delete(childHome, True)
+    End Sub
+End Class

@@ -67,9 +67,11 @@ Friend Module Program
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
     End Sub
 
+    ''' <summary>The data folder that the repository ships.</summary>
+    Public ReadOnly Source As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "Virtual_Radionic_Instrument"))
+
     Private Sub Start()
-        Dim source As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "Virtual_Radionic_Instrument"))
-        CopyFolder(source, Data)
+        CopyFolder(Source, Data)
         Environment.SetEnvironmentVariable("HOME", Home)
         ' The desktop's opener: a script that notes the documents handed to it.
         Dim opener As String = Path.Combine(Directory.CreateDirectory(Path.Combine(Home, "bin")).FullName, "xdg-open")
