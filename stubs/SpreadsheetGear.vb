@@ -4,7 +4,6 @@
 Namespace SpreadsheetGear
 
     Public Enum HAlign
-        General
         Left
         Center
         Right
@@ -16,11 +15,9 @@ Namespace SpreadsheetGear
 
     Public Interface IWorksheets
         Default ReadOnly Property Item(ByVal index As Integer) As IWorksheet
-        ReadOnly Property Count As Integer
     End Interface
 
     Public Interface IWorksheet
-        ReadOnly Property Name As String
         ReadOnly Property Cells As IRange
     End Interface
 
@@ -51,12 +48,6 @@ Namespace SpreadsheetGear
                 Return Sheets(index)
             End Get
         End Property
-
-        Public ReadOnly Property Count As Integer Implements IWorksheets.Count
-            Get
-                Return Sheets.Count
-            End Get
-        End Property
     End Class
 
     Friend Class Worksheet
@@ -72,7 +63,7 @@ Namespace SpreadsheetGear
             _name = name
         End Sub
 
-        Public ReadOnly Property Name As String Implements IWorksheet.Name
+        Public ReadOnly Property Name As String
             Get
                 Return _name
             End Get
@@ -198,7 +189,7 @@ Namespace SpreadsheetGear
 
         Public Property HorizontalAlignment As HAlign Implements IRange.HorizontalAlignment
             Get
-                Dim a As HAlign = HAlign.General
+                Dim a As HAlign = HAlign.Left
                 _sheet.Alignments.TryGetValue(_col1, a)
                 Return a
             End Get

@@ -124,7 +124,7 @@ Namespace SpreadsheetGear.Windows.Forms
                 Dim width As Double = 8.43
                 _active.Widths.TryGetValue(c, width)
                 _grid.Columns(c).Width = CInt(width * 7 + 5)
-                Dim align As HAlign = HAlign.General
+                Dim align As HAlign = HAlign.Left
                 _active.Alignments.TryGetValue(c, align)
                 _grid.Columns(c).DefaultCellStyle.Alignment = If(align = HAlign.Center, DataGridViewContentAlignment.MiddleCenter, If(align = HAlign.Right, DataGridViewContentAlignment.MiddleRight, DataGridViewContentAlignment.MiddleLeft))
             Next
