@@ -291,8 +291,7 @@ Public Class Delawarr
             bereinigen()
             MsgBox(Systemmeldung(16), MsgBoxStyle.Information, "Input")
         End If
-        If mode = 2 Then
-            Radionics.FolderBrowserDialog1.ShowDialog()
+        If mode = 2 AndAlso Radionics.FolderBrowserDialog1.ShowDialog() = DialogResult.OK Then
             Try
                 FileOpen(1, IO.Path.Combine(Radionics.FolderBrowserDialog1.SelectedPath, "VRI.out"), OpenMode.Binary)
                 FilePutObject(1, collected)
