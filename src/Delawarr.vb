@@ -193,19 +193,20 @@ Public Class Delawarr
     ''' 10) empty or past; for a well treatment, its well (column 15) 1 to 7 and not running.
     ''' </summary>
     Private Function Treatment_due(ByVal row As Integer) As Boolean
-        Dim repetitions As Double = 1
-        If Treatments(row, 7) <> "" Then repetitions = Val(Treatments(row, 7))
-        If repetitions < 1 Then Return False
+        If Repetitions_left(row) < 1 Then Return False
         If Treatments(row, 10) <> "" AndAlso Not (IsDate(Treatments(row, 10)) AndAlso CDate(Treatments(row, 10)) <= Now) Then Return False
         If Treatments(row, 9) = "Peggotty" Or Treatments(row, 9) = "Sanjeevini" Then Return True
         Dim wellnumber As Double = Val(Treatments(row, 15))
         Return wellnumber >= 1 And wellnumber <= 7 AndAlso Devicepattern.Well_Timer(CInt(wellnumber)).Enabled = False
     End Function
 
+    Private Function Repetitions_left(ByVal row As Integer) As Double
+        If Treatments(row, 7) = "" Then Return 1
+        Return Val(Treatments(row, 7))
+    End Function
+
     Private Sub run_treatment(ByVal row As Integer)
-        Dim repetitions As Double = 1
-        If Treatments(row, 7) <> "" Then repetitions = Val(Treatments(row, 7))
-        Treatments(row, 7) = CStr(repetitions - 1)
+        Treatments(row, 7) = CStr(Repetitions_left(row) - 1)
         Treatments(row, 10) = CStr(Now.AddHours(Val(Treatments(row, 8))))
 
         Dim rate As String = Treatments(row, 2), name As String = Treatments(row, 14), colour As String = Treatments(row, 6)
