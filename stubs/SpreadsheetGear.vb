@@ -1,6 +1,7 @@
 ' Stand-in for SpreadsheetGear's workbook model, which can't be had here: only the members that
 ' Allwells and Managewells call. Cells hold what was set; a range counts its rows and columns from
-' its top-left cell.
+' its top-left cell. Column widths and alignment are kept for the view; orientation and number
+' format are taken and not shown.
 Namespace SpreadsheetGear
 
     Public Enum HAlign
@@ -26,10 +27,10 @@ Namespace SpreadsheetGear
         Default ReadOnly Property Item(ByVal address As String) As IRange
         Property Formula As String
         Property Value As Object
-        Property ColumnWidth As Double
-        Property Orientation As Integer
-        Property NumberFormat As String
-        Property HorizontalAlignment As HAlign
+        WriteOnly Property ColumnWidth As Double
+        WriteOnly Property Orientation As Integer
+        WriteOnly Property NumberFormat As String
+        WriteOnly Property HorizontalAlignment As HAlign
     End Interface
 
     Friend Class Workbook
@@ -56,7 +57,6 @@ Namespace SpreadsheetGear
         Friend ReadOnly Values As New Dictionary(Of Point, Object)
         Friend ReadOnly Widths As New Dictionary(Of Integer, Double)
         Friend ReadOnly Alignments As New Dictionary(Of Integer, HAlign)
-        Friend ReadOnly Formats As New Dictionary(Of Integer, String)
         Private ReadOnly _name As String
 
         Friend Sub New(ByVal name As String)
@@ -159,46 +159,34 @@ Namespace SpreadsheetGear
             Next
         End Sub
 
-        Public Property ColumnWidth As Double Implements IRange.ColumnWidth
-            Get
-                Dim w As Double = 8.43
-                _sheet.Widths.TryGetValue(_col1, w)
-                Return w
-            End Get
+        Public WriteOnly Property ColumnWidth As Double Implements IRange.ColumnWidth
             Set(ByVal value As Double)
-                For c As Integer = _col1 To _col2
-                    _sheet.Widths(c) = value
-                Next
+                ForColumns(_sheet.Widths, value)
             End Set
         End Property
 
-        Public Property Orientation As Integer Implements IRange.Orientation
+        Public WriteOnly Property Orientation As Integer Implements IRange.Orientation
+            Set(ByVal value As Integer)
+            End Set
+        End Property
 
-        Public Property NumberFormat As String Implements IRange.NumberFormat
-            Get
-                Dim f As String = "General"
-                _sheet.Formats.TryGetValue(_col1, f)
-                Return f
-            End Get
+        Public WriteOnly Property NumberFormat As String Implements IRange.NumberFormat
             Set(ByVal value As String)
-                For c As Integer = _col1 To _col2
-                    _sheet.Formats(c) = value
-                Next
             End Set
         End Property
 
-        Public Property HorizontalAlignment As HAlign Implements IRange.HorizontalAlignment
-            Get
-                Dim a As HAlign = HAlign.Left
-                _sheet.Alignments.TryGetValue(_col1, a)
-                Return a
-            End Get
+        Public WriteOnly Property HorizontalAlignment As HAlign Implements IRange.HorizontalAlignment
             Set(ByVal value As HAlign)
-                For c As Integer = _col1 To _col2
-                    _sheet.Alignments(c) = value
-                Next
+                ForColumns(_sheet.Alignments, value)
             End Set
         End Property
+
+        ''' <summary>Sets a column format for each column of the range.</summary>
+        Private Sub ForColumns(Of T)(ByVal formats As Dictionary(Of Integer, T), ByVal value As T)
+            For c As Integer = _col1 To _col2
+                formats(c) = value
+            Next
+        End Sub
     End Class
 
 End Namespace
