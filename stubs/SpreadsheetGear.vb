@@ -57,17 +57,6 @@ Namespace SpreadsheetGear
         Friend ReadOnly Values As New Dictionary(Of Point, Object)
         Friend ReadOnly Widths As New Dictionary(Of Integer, Double)
         Friend ReadOnly Alignments As New Dictionary(Of Integer, HAlign)
-        Private ReadOnly _name As String
-
-        Friend Sub New(ByVal name As String)
-            _name = name
-        End Sub
-
-        Public ReadOnly Property Name As String
-            Get
-                Return _name
-            End Get
-        End Property
 
         Public ReadOnly Property Cells As IRange Implements IWorksheet.Cells
             Get

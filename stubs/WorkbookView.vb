@@ -34,19 +34,12 @@ Namespace SpreadsheetGear.Windows.Forms
         End Sub
 
         ''' <summary>The stand-in's own format: the names of the sheets, one a line.</summary>
-        Public Property WorkbookSetState As String
-            Get
-                Dim names As New List(Of String)
-                For Each s As Worksheet In _workbook.Sheets
-                    names.Add(s.Name)
-                Next
-                Return String.Join(vbLf, names)
-            End Get
+        Public WriteOnly Property WorkbookSetState As String
             Set(ByVal value As String)
                 _workbook = New Workbook()
                 _tabs.TabPages.Clear()
                 For Each name As String In value.Split(New Char() {ControlChars.Cr, ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries)
-                    _workbook.Sheets.Add(New Worksheet(name))
+                    _workbook.Sheets.Add(New Worksheet())
                     _tabs.TabPages.Add(name)
                 Next
                 _active = _workbook.Sheets(0)
