@@ -152,6 +152,7 @@ Public Class Allwells
                 If Treatments(i, 9) <> Nothing Then cell(wsheet)(i1, 3).Formula = Treatments(i, 9)
                 If Treatments(i, 1) <> Nothing Then cell(wsheet)(i1, 4).Formula = Treatments(i, 1)
                 If Treatments(i, 2) <> Nothing Then cell(wsheet)(i1, 5).Formula = Treatments(i, 2)
+                If Treatments(i, 5) <> Nothing Then cell(wsheet)(i1, 6).Formula = Treatments(i, 5)
                 If Treatments(i, 6) <> Nothing Then cell(wsheet)(i1, 7).Formula = Treatments(i, 6)
                 If Treatments(i, 7) <> Nothing Then cell(wsheet)(i1, 8).Formula = Treatments(i, 7)
                 If Treatments(i, 8) <> Nothing Then cell(wsheet)(i1, 9).Formula = Treatments(i, 8)
@@ -212,8 +213,7 @@ Public Class Allwells
                 Treatments(i2, 1) = cell(wsh)(i, 4).Formula
 
                 Treatments(i2, 2) = cell(wsh)(i, 5).Formula
-                ' Column G is never filled on load, so Treatments(,5) holds only what was typed or
-                ' pasted there.
+                ' Column G holds the second intention, Treatments(,5).
                 Treatments(i2, 5) = cell(wsh)(i, 6).Formula
                 Treatments(i2, 6) = cell(wsh)(i, 7).Formula
                 Treatments(i2, 7) = cell(wsh)(i, 8).Formula

@@ -54,6 +54,8 @@ Partial Class Delawarr
         Me.Potentizer_on = New System.Windows.Forms.RadioButton()
         Me.Potentizer_off = New System.Windows.Forms.RadioButton()
         Me.Potency = New System.Windows.Forms.NumericUpDown()
+        Me.Potentizer_LED = New System.Windows.Forms.PictureBox()
+        Me.Potentizer_lockbox = New System.Windows.Forms.PictureBox()
         Me.Areabutton = New System.Windows.Forms.CheckBox()
         Me.Button10 = New System.Windows.Forms.Button()
         Me.Dummy = New System.Windows.Forms.PictureBox()
@@ -366,6 +368,22 @@ Partial Class Delawarr
         Me.Potency.Size = New System.Drawing.Size(90, 22)
         Me.Potency.Maximum = New Decimal(New Integer() {99, 0, 0, 0})
         Me.Potency.Name = "Potency"
+        '
+        'Potentizer_LED
+        '
+        Me.Potentizer_LED.Location = New System.Drawing.Point(130, 62)
+        Me.Potentizer_LED.Size = New System.Drawing.Size(16, 16)
+        Me.Potentizer_LED.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.Potentizer_LED.Name = "Potentizer_LED"
+        Me.Potentizer_LED.WaitOnLoad = True
+        '
+        'Potentizer_lockbox
+        '
+        Me.Potentizer_lockbox.Location = New System.Drawing.Point(155, 62)
+        Me.Potentizer_lockbox.Size = New System.Drawing.Size(16, 16)
+        Me.Potentizer_lockbox.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.Potentizer_lockbox.Name = "Potentizer_lockbox"
+        Me.Potentizer_lockbox.WaitOnLoad = True
         '
         'Areabutton
         '
@@ -687,6 +705,8 @@ Partial Class Delawarr
         Me.Potentizerbox.Controls.Add(Me.Potentizer_on)
         Me.Potentizerbox.Controls.Add(Me.Potentizer_off)
         Me.Potentizerbox.Controls.Add(Me.Potency)
+        Me.Potentizerbox.Controls.Add(Me.Potentizer_LED)
+        Me.Potentizerbox.Controls.Add(Me.Potentizer_lockbox)
         '
         'Controltimer
         '
@@ -822,6 +842,8 @@ Partial Class Delawarr
     Friend WithEvents Potentizer_on As System.Windows.Forms.RadioButton
     Friend WithEvents Potentizer_off As System.Windows.Forms.RadioButton
     Friend WithEvents Potency As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Potentizer_LED As System.Windows.Forms.PictureBox
+    Friend WithEvents Potentizer_lockbox As System.Windows.Forms.PictureBox
     Friend WithEvents Areabutton As System.Windows.Forms.CheckBox
     Friend WithEvents Button10 As System.Windows.Forms.Button
     Friend WithEvents Dummy As System.Windows.Forms.PictureBox

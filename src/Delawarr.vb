@@ -44,6 +44,8 @@ Public Class Delawarr
         Next
         area1.ImageLocation = logogold
         area2.ImageLocation = logogold
+        Potentizer_LED.ImageLocation = potentizer_LED_off
+        Potentizer_lockbox.ImageLocation = potentizer_Lock_off
         Me.BackgroundImage = Backleather
 
         set_complexity()
@@ -117,6 +119,32 @@ Public Class Delawarr
     Public Sub set_complexity()
         Button10.Visible = complexity >= 1
         Potentizerbox.Visible = complexity >= 3
+    End Sub
+
+    ''' <summary>
+    ''' The LED follows the potentizer switch; when it goes off, the interior's groundplate, link and
+    ''' bars are hidden.
+    ''' </summary>
+    Private Sub Potentizer_on_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Potentizer_on.CheckedChanged
+        If Potentizer_on.Checked Then Potentizer_LED.ImageLocation = potentizer_LED_on Else Potentizer_LED.ImageLocation = potentizer_LED_off
+        If Potentizer_on.Checked Then Exit Sub
+        Devicepattern.Potentizer_Groundplate.Visible = False
+        Devicepattern.Potentizer_link.Visible = False
+        For b As Integer = 1 To 6
+            Devicepattern.Potentizer(b).Visible = False
+        Next
+    End Sub
+
+    ''' <summary>A click on the lock holds the potentizer on after loading and erasing, or frees it.</summary>
+    Private Sub Potentizer_lockbox_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Potentizer_lockbox.Click
+        potentizer_lock = Not potentizer_lock
+        If potentizer_lock Then Potentizer_lockbox.ImageLocation = potentizer_lock_on Else Potentizer_lockbox.ImageLocation = potentizer_Lock_off
+    End Sub
+
+    ''' <summary>A click on a well's light or patch opens Manage Wells at that well.</summary>
+    Private Sub well_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles light1.Click, light2.Click, light3.Click, light4.Click, light5.Click, light6.Click, light7.Click, patch1.Click, patch2.Click, patch3.Click, patch4.Click, patch5.Click, patch6.Click, patch7.Click
+        well = Math.Max(Array.IndexOf(welllight, sender), Array.IndexOf(well_patch, sender))
+        Radionics.Call_Managewells()
     End Sub
 
     Public Sub Set_language_Delawarr()
@@ -253,7 +281,8 @@ Public Class Delawarr
         Dim run As Boolean = Controltimer.Enabled
         Controltimer.Enabled = False
         Dim folders() As String = Collector.GetDirectories(My.Settings.startpath, "*.*", IO.SearchOption.AllDirectories)
-        If folders Is Nothing Then
+        ' Mode 2 asks for the folder first, so that a cancelled choice leaves the sheets unmarked.
+        If folders Is Nothing OrElse (mode = 2 AndAlso Radionics.FolderBrowserDialog1.ShowDialog() <> DialogResult.OK) Then
             Controltimer.Enabled = run
             Exit Sub
         End If
@@ -276,6 +305,7 @@ Public Class Delawarr
             Collector.Label2.Text = IO.Path.GetFileName(sheets(s))
             Collector.ProgressBar1.Value = s + 1
             Collector.Refresh()
+            Application.DoEvents()
             Dim rows As Object = Collector.Treatments_from_Sheet("file:///" & Replace(sheets(s), "\", "/"), mode)
             Dim r As Integer = 0
             Do While (mode = 1 Or mode = 2) AndAlso r <= UBound(rows, 1) AndAlso rows(r, 2) <> ""
@@ -292,7 +322,7 @@ Public Class Delawarr
             bereinigen()
             MsgBox(Systemmeldung(16), MsgBoxStyle.Information, "Input")
         End If
-        If mode = 2 AndAlso Radionics.FolderBrowserDialog1.ShowDialog() = DialogResult.OK Then
+        If mode = 2 Then
             Try
                 FileOpen(1, IO.Path.Combine(Radionics.FolderBrowserDialog1.SelectedPath, "VRI.out"), OpenMode.Binary)
                 FilePutObject(1, collected)

@@ -81,6 +81,8 @@ Module Module1
 
     Public back_flag As Boolean
     Public exit_flag As Boolean
+    ''' <summary>Set before Application.Restart, so that closing asks nothing and does not End.</summary>
+    Public restarting As Boolean
     Public next_flag As Boolean
     Public SSC(100, 100) As String
     Public newAnalysis As Boolean = False

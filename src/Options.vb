@@ -145,7 +145,7 @@ Public Class Options
             StudentAnalysis.Text = "usar pagina del análisis del RA"
 
         End If
-        If language = "french" Then
+        If language = "french" Or language = "francais" Then
             first.Text = "Date d'installation:  " & My.Settings.FirstRun
             Treatcount.Text = "contre d'émission:     " & treatmentscounter
             languagebox.Text = "Langue"
@@ -299,10 +299,10 @@ Public Class Options
     End Sub
     ''' <summary>
     ''' Closing reruns the licence check with whatever is in the boxes, saved or not, before the
-    ''' stored level is kept.
+    ''' stored level is kept; not in a restart, which closes the main window first.
     ''' </summary>
     Public Sub schließen() Handles MyBase.Closing
-        CheckLic()
+        If Not restarting Then CheckLic()
     End Sub
 
     ''' <summary>
@@ -456,8 +456,10 @@ Public Class Options
             If Advanced_functions.Checked = True Then My.Settings.advanced = True
             If Advanced_functions.Checked = False Then My.Settings.advanced = False
             My.Settings.Save()
+            restarting = True
             Application.Restart()
-            Options_Load(sender, e)
+            ' The window is reloaded only where the restart left it open.
+            If Not IsDisposed Then Options_Load(sender, e)
         End If
 
 

@@ -157,7 +157,8 @@ Public Class Radionics
 
 
         Dim persistmode As ToolStripManagerRenderMode = ToolStripManager.RenderMode
-        ToolStripManager.RenderMode = ToolStripManagerRenderMode.System
+        ' Mono's System renderer draws no check marks, so it keeps its own renderer there.
+        If Environment.OSVersion.Platform = PlatformID.Win32NT Then ToolStripManager.RenderMode = ToolStripManagerRenderMode.System
         Icon = My.Resources.Instrument_small
 
         If Environment.OSVersion.Platform = PlatformID.Win32NT Then
@@ -203,8 +204,11 @@ Public Class Radionics
         If Format(My.Settings.FirstRun, "dd.mm.yyyy") < "01.01.1910" Then My.Settings.FirstRun = Date.Now
 
         Me.WindowState = My.Settings.Windowsize
-        ' language must be set before set_language_radionics. The licence check comes after it, so
+        ' language and Sanjeevini_on must be set before set_language_radionics, which names the
+        ' advanced items only when Sanjeevini_on is set. The licence check comes after it, so
         ' Systemmeldung is already filled by then.
+        Sanjeevini_on = False
+        If My.Settings.advanced = True Then Sanjeevini_on = True
         language = My.Settings.Language
         set_language_radionics()
         complexity = CheckLisence(My.Settings.Licencenumber, My.Settings.Name)
@@ -235,8 +239,6 @@ Public Class Radionics
         Delawarr.Show()
         Delawarr.Refresh()
         Me.Text = "The Virtual Radionic Instrument - " & My.Settings.Name
-        Sanjeevini_on = False
-        If My.Settings.advanced = True Then Sanjeevini_on = True
 
         ' Without the advanced setting, every sheet and USB transfer item and its separators is
         ' hidden, and their texts are cleared.
@@ -563,6 +565,7 @@ Public Class Radionics
         ergebnis = MsgBox(Systemmeldung(9), vbCritical Or vbQuestion Or vbYesNo, "Reset")
         ' 6 is the Yes result of the message box.
         If ergebnis = 6 Then
+            restarting = True
             Application.Restart()
         End If
     End Sub
@@ -573,28 +576,30 @@ Public Class Radionics
 
     ''' <summary>
     ''' Shared by the Exit menu item and the form's Closing event, so both go through the same
-    ''' confirmation.
+    ''' confirmation. Cancel keeps a closing window open.
     ''' </summary>
     Private Sub radionicwindowclosing(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem1.Click, Me.Closing
-        shutdown_routine()
+        If shutdown_routine() = False AndAlso TypeOf e Is System.ComponentModel.CancelEventArgs Then CType(e, System.ComponentModel.CancelEventArgs).Cancel = True
     End Sub
 
     ''' <summary>
     ''' Confirms and exits. 1 is the OK result. Settings are saved before the autosave, and End then
-    ''' stops the process at once, so no closing code on other forms runs after it.
+    ''' stops the process at once, so no closing code on other forms runs after it. A restart asks
+    ''' nothing and leaves the ending to Application.Restart. Returns False on Cancel.
     ''' </summary>
-    Sub shutdown_routine()
-        Dim ergebnis As Integer
-        ergebnis = MsgBox(Systemmeldung(10), vbOKCancel Or vbQuestion Or vbCritical, "Shut down")
+    Function shutdown_routine() As Boolean
+        Dim ergebnis As Integer = 1
+        If Not restarting Then ergebnis = MsgBox(Systemmeldung(10), vbOKCancel Or vbQuestion Or vbCritical, "Shut down")
         If ergebnis = 1 Then
             My.Settings.treatmentscounter = treatmentscounter
             My.Settings.Language = language
             My.Settings.Windowsize = Me.WindowState
             My.Settings.Save()
             Autosave()
-            End
+            If Not restarting Then End
         End If
-    End Sub
+        Return ergebnis = 1
+    End Function
 
     Private Sub OptionMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OptionMenuItem.Click
         My.Settings.Windowsize = Me.WindowState
@@ -983,6 +988,7 @@ Public Class Radionics
             Systemmeldung(4) = "Treatments Files (*.trm)|*.trm|All Files (*.*)|*.*"
             Systemmeldung(5) = "Datei konnte nicht gespeichert werden!"
             Systemmeldung(6) = "Programmtabelle (*.csv)|*.csv|Alle Dateien (*.*)|*.*"
+            Systemmeldung(7) = "Datei konnte nicht eingelesen werden - bitte Format der *.csv Datei prüfen"
             ' Entry 8 is the CSV header written by the save routine. Its column order must stay
             ' aligned with the save and load routines.
             Systemmeldung(8) = "Eingabefeld, Name, Datum, Basis, Intention, Rate, Intention, Farbe, Wiederholungen, Pause (h), Zeit"
@@ -1085,6 +1091,7 @@ Public Class Radionics
             Systemmeldung(4) = "Archivos estado (*.trm)|*.trm|All Files (*.*)|*.*"
             Systemmeldung(5) = "File could not be saved"
             Systemmeldung(6) = "Tabla de programma (*.csv)|*.csv|All Files (*.*)|*.*"
+            Systemmeldung(7) = "Archivo no se pudo leer - compruebe el formato del archivo *.csv, por favor"
             Systemmeldung(8) = "Entrada, Nombre, Fecha, Basis, Intención, Rate, Intention, Farbe, Wiederholungen, Pause (h), Zeit"
             Systemmeldung(9) = "Reinicializar el instrumento?"
             Systemmeldung(10) = "Apagar el instrumento?"

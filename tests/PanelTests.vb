@@ -53,12 +53,15 @@ Public Class PanelTests
     End Sub
 
     <Fact>
-    Public Sub A_D_potency_takes_the_homoeopathic_path_and_shows_the_potentizer_bars()
+    Public Sub A_D_potency_takes_the_homoeopathic_path_and_shows_the_potentizer_bars_while_on_or_locked()
         Ui(Sub()
                Dim front As Delawarr = Forms.Delawarr, interior As Devicepattern = Forms.Devicepattern
                interior.TextBox1.Text = "123D6"
                interior.Button1.PerformClick()
                Pump(300)
+               ' The lock holds the potentizer on when the loading ends and when the well is erased.
+               Click(front.Potentizer_lockbox)
+               Assert.Equal(potentizer_lock_on, front.Potentizer_lockbox.ImageLocation)
                ' The well's own timer runs fast, so that the wait for the first rate ends soon.
                Dim fast As Timer = Meanwhile(Sub() interior.Well_Timer(1).Interval = 10)
                interior.SetWell1.PerformClick()
@@ -71,6 +74,12 @@ Public Class PanelTests
                Assert.Equal("", front.TextBox1.Text)
                interior.Button15.PerformClick()
                Assert.False(interior.well_box(1).Visible Or front.well_patch(1).Visible)
+               Assert.True(interior.Potentizer_Groundplate.Visible And interior.Potentizer_link.Visible And interior.Potentizer(2).Visible)
+               Assert.Equal(potentizer_LED_on, front.Potentizer_LED.ImageLocation)
+               Click(front.Potentizer_lockbox)
+               interior.Button15.PerformClick()
+               Assert.False(interior.Potentizer_Groundplate.Visible Or interior.Potentizer_link.Visible Or interior.Potentizer(1).Visible Or interior.Potentizer(2).Visible)
+               Assert.Equal(potentizer_LED_off, front.Potentizer_LED.ImageLocation)
                front.Potency.Value = 0
            End Sub)
     End Sub

@@ -73,6 +73,8 @@ Friend Module Program
     Private Sub Start()
         CopyFolder(Source, Data)
         Environment.SetEnvironmentVariable("HOME", Home)
+        ' The settings too are kept in that HOME, so that each run starts from the first run's values.
+        Environment.SetEnvironmentVariable("XDG_DATA_HOME", Path.Combine(Home, ".local", "share"))
         ' The desktop's opener: a script that notes the documents handed to it.
         Dim opener As String = Path.Combine(Directory.CreateDirectory(Path.Combine(Home, "bin")).FullName, "xdg-open")
         IO.File.WriteAllText(opener, "#!/bin/sh" & vbLf & "echo ""$1"" >> """ & Opened & """" & vbLf)
@@ -168,8 +170,8 @@ Friend Module Program
         Return timer
     End Function
 
-    Public Sub Click(ByVal box As CheckBox)
-        GetType(CheckBox).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(box, {EventArgs.Empty})
+    Public Sub Click(ByVal box As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(box, {EventArgs.Empty})
     End Sub
 
     Private Function Field(ByVal target As Object, ByVal name As String) As Object

@@ -76,6 +76,10 @@ Public Class SheetTests
         Ui(Sub()
                Clients()
                Dim usb As String = Directory.CreateDirectory(Path.Combine(Home, "stick")).FullName
+               ' A cancelled folder choice writes nothing and leaves the rows unmarked.
+               Answer(DialogResult.Cancel)
+               Forms.Radionics.ToolStripMenuItem2.PerformClick()
+               Assert.False(IO.File.Exists(Path.Combine(usb, "VRI.out")))
                Answer(usb)
                Forms.Radionics.ToolStripMenuItem2.PerformClick()
                Rows(Row("5", "Old", "555"))

@@ -13,10 +13,16 @@ Public Class StartTests
                Assert.Same(Backwood, Forms.Devicepattern.BackgroundImage)
                Assert.Equal(Path.Combine(Data, "Picture", "Skin_Default") & "/", Skinpfad)
                Assert.Equal(D00, Delawarr_dial(12).ImageLocation)
-               language = "deutsch"
-               main.set_language_radionics()
+               ' A start with the stored language deutsch and the advanced functions on names every item in it;
+               ' it reads Sanjeevini.csv anew, as a first start does.
+               Settings.Language = "deutsch"
+               Sanjeevini_on = False
+               SSC = New String(100, 100) {}
+               GetType(Radionics).GetMethod("Radionics_Load", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(main, {main, EventArgs.Empty})
                Assert.Equal("Programm", main.Programmenu.Text)
                Assert.Equal("Start Programm", Systemmeldung(11))
+               Assert.Equal("Lade Balancierungen aus USB-Transfer", main.ToolStripMenuItem1.Text)
+               Settings.Language = "english"
                language = "english"
                main.set_language_radionics()
            End Sub)

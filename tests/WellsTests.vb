@@ -7,6 +7,7 @@ Public Class WellsTests
     Public Sub Edit_treatment_file_shows_wells_1_to_7_and_OK_writes_the_typed_cell_back()
         Ui(Sub()
                Rows(Row("1", "Anna", "123"), Row("9", "Area", "999"), Row("2", "Ben", "456"))
+               Treatments(3, 5) = "calm"
                Forms.Radionics.EditTreatmentFileToolStripMenuItem1.PerformClick()
                Dim edit As Allwells = Forms.Allwells
                Dim cells As DataGridView = Grid(edit.Wellstable)
@@ -16,6 +17,7 @@ Public Class WellsTests
                edit.Button1.PerformClick()
                Assert.Equal("123 4567", Rates())
                Assert.Equal("2", Treatments(2, 15))
+               Assert.Equal("calm", Treatments(2, 5))
            End Sub)
     End Sub
 
@@ -46,11 +48,10 @@ Public Class WellsTests
     End Sub
 
     <Fact>
-    Public Sub Manage_wells_puts_each_row_on_its_well_s_sheet_opens_at_the_current_well_and_OK_rebuilds_the_table()
+    Public Sub Manage_wells_puts_each_row_on_its_well_s_sheet_opens_at_the_well_clicked_on_the_front_panel_and_OK_rebuilds_the_table()
         Ui(Sub()
                Rows(Row("3", "Carl", "333"), Row("1", "Anna", "111"), Row("3", "Cora", "334"))
-               well = 3
-               Forms.Radionics.ManageWellsToolStripMenuItem.PerformClick()
+               Click(Forms.Delawarr.light3)
                Dim manage As Managewells = Forms.Managewells
                Dim book As SpreadsheetGear.IWorkbook = manage.Wellstable.ActiveWorkbook
                Assert.Same(book.Worksheets(2), manage.Wellstable.ActiveWorksheet)
