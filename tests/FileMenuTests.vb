@@ -61,7 +61,8 @@ Public Class ExitTests
     ''' <summary>
     ''' OK or Yes ends the process, so the program runs here as a process of its own, on a display of
     ''' its own, with a home of its own; xdotool clicks File and the item at the given height, presses
-    ''' Enter in the prompt, waits for the process to end and runs the lines after it.
+    ''' Enter in the prompt, waits for the process to end and runs the lines after it. The display
+    ''' does not reset when its last client goes, so that a restarted program finds it.
     ''' </summary>
     Private Function RunFileMenu(ByVal itemY As Integer, ByVal prompt As String, ByVal ParamArray after() As String) As String
         Dim childHome As String = Path.Combine(Path.GetTempPath(), "vri-exit-" & Guid.NewGuid().ToString("N"))
@@ -78,7 +79,7 @@ Public Class ExitTests
             "sleep 1",
             "xdotool windowfocus $m key Return",
             "wait $!"}.Concat(after)) & vbLf)
-        Dim run As New ProcessStartInfo("timeout", "120 xvfb-run -a -s ""-screen 0 1280x800x24"" bash """ & script & """") With {.UseShellExecute = False}
+        Dim run As New ProcessStartInfo("timeout", "120 xvfb-run -a -s ""-screen 0 1280x800x24 -noreset"" bash """ & script & """") With {.UseShellExecute = False}
         run.EnvironmentVariables("HOME") = childHome
         run.EnvironmentVariables("XDG_DATA_HOME") = Path.Combine(childHome, ".local", "share")
         Process.Start(run).WaitForExit()
