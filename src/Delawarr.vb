@@ -126,8 +126,11 @@ Public Class Delawarr
     ''' bars are hidden.
     ''' </summary>
     Private Sub Potentizer_on_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Potentizer_on.CheckedChanged
-        If Potentizer_on.Checked Then Potentizer_LED.ImageLocation = potentizer_LED_on Else Potentizer_LED.ImageLocation = potentizer_LED_off
-        If Potentizer_on.Checked Then Exit Sub
+        If Potentizer_on.Checked Then
+            Potentizer_LED.ImageLocation = potentizer_LED_on
+            Exit Sub
+        End If
+        Potentizer_LED.ImageLocation = potentizer_LED_off
         Devicepattern.Potentizer_Groundplate.Visible = False
         Devicepattern.Potentizer_link.Visible = False
         For b As Integer = 1 To 6
