@@ -1,4 +1,6 @@
 Public Class Allwells
+    ''' <summary>The table rows that fill_wellstable put into the grid; write_back keeps the others.</summary>
+    Private shown_rows(10000) As Boolean
     Private Sub Allwells_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.BackgroundImage = Backwood
         init_wellstable2()
@@ -93,6 +95,7 @@ Public Class Allwells
         cell(0) = Wellstable.ActiveWorksheet.Cells("a1:j1001")
 
         i1 = 1
+        ReDim shown_rows(10000)
         '****************************************
         If language = "english" Then
             cell(wsheet)(0, 0).Formula = "Well"
@@ -157,6 +160,7 @@ Public Class Allwells
                 If Treatments(i, 7) <> Nothing Then cell(wsheet)(i1, 8).Formula = Treatments(i, 7)
                 If Treatments(i, 8) <> Nothing Then cell(wsheet)(i1, 9).Formula = Treatments(i, 8)
                 If Treatments(i, 10) <> Nothing Then cell(wsheet)(i1, 10).Value = Treatments(i, 10)
+                shown_rows(i) = True
                 i1 = i1 + 1
             End If
             i = i + 1
@@ -179,15 +183,16 @@ Public Class Allwells
 
         wsh = 0
         Wellstable.ActiveWorksheet = ws.Item(wsh)
-        cell(wsh) = Wellstable.ActiveWorksheet.Cells("a1:j500")
-        ' The table is rebuilt from the grid alone: rows with a well outside 1 to 7, never shown,
-        ' do not survive, and only grid rows 1 to 500 are read back.
+        cell(wsh) = Wellstable.ActiveWorksheet.Cells("a1:j1001")
+        ' The table is rebuilt from grid rows 1 to 1000, as many as fill_wellstable fills; the rows
+        ' that it did not show, with a well outside 1 to 7 or past row 1000, follow them unchanged.
+        Dim before(,) As String = Treatments
         Erase Treatments
         ReDim Treatments(10000, 15)
         i2 = 1
         wsh = 0
 
-        For i = 1 To 500
+        For i = 1 To 1000
             ' A row is kept only if column F, loaded from Treatments(,2), is non-empty; rows
             ' without it are dropped, whatever else they hold.
             If cell(wsh)(i, 5).Formula <> "" Then
@@ -225,6 +230,7 @@ Public Class Allwells
                 i2 = i2 + 1
             End If
         Next
+        Keep_unshown_rows(before, shown_rows, i2)
         Wellstable.ReleaseLock()
     End Sub
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click

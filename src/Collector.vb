@@ -20,7 +20,7 @@ Public Class Collector
             If language = "english" Then Messagetext1 = "not sufficient user rights to access all folders in chosen path!"
             If language = "deutsch" Then Messagetext1 = "Keine ausreichenden Zugriffsrechte auf alle Verzeichnisse für diesem Pfad!"
             If language = "espanol" Then Messagetext1 = "derechos de usuario no son suficiente para acceder a todas las catálogos!"
-            If language = "Italian" Then Messagetext1 = "non diritti utente sufficienti per accedere a tutte le cartelle nel percorso scelto!"
+            If language = "italian" Then Messagetext1 = "non diritti utente sufficienti per accedere a tutte le cartelle nel percorso scelto!"
             If language = "french" Then Messagetext1 = "pas des droits d'utilisateur suffisants pour accéder à tous les dossiers dans le chemin choisi!"
             MsgResult = MsgBox(Messagetext1, MsgBoxStyle.Critical, "Error")
         End Try
@@ -51,7 +51,8 @@ Public Class Collector
     End Sub
     ''' <summary>
     ''' The result is a 1001 x 16 array filled from row 0 up, with unused rows left Nothing. Slots
-    ''' 3, 4, 12 and 13 are never set. Any exception returns whatever was filled so far.
+    ''' 3, 4, 12 and 13 are never set. Any exception closes the document and returns whatever was
+    ''' filled so far.
     ''' </summary>
     Function Treatments_from_Sheet(ByVal sheet_path As String, ByVal store As Integer)
         Dim studierenBehandlungen(1000, 15)
@@ -147,6 +148,9 @@ Public Class Collector
             Treatments_from_Sheet = studierenBehandlungen
 
         Catch
+            ' A loaded document is closed here too, so that it does not stay open, hidden, in the
+            ' office process.
+            Try : oDocument.close(True) : Catch : End Try
             Treatments_from_Sheet = studierenBehandlungen
         End Try
     End Function

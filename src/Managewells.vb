@@ -1,4 +1,6 @@
 Public Class Managewells
+    ''' <summary>The table rows that fill_wellstable put into a sheet; write_back keeps the others.</summary>
+    Private shown_rows(10000) As Boolean
 
     Private Sub Managewells_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Me.BackgroundImage = Backwood
@@ -165,13 +167,13 @@ Public Class Managewells
             End If
         Next iwNr
 
+        ReDim shown_rows(10000)
         For iwNr = 0 To 6
             iRangeNr = 1
             iWtmpNr = 1
-            ' Scans Treatments rows 1 to 1000, the first of which has index 1, and keeps the rows
-            ' whose well number (field 15) equals this tab's well, in their original order.
-            ' Entries beyond row 1000 are not shown.
-            Do Until iWtmpNr > 1000
+            ' Scans all Treatments rows, 1 to 10000, the first of which has index 1, and keeps the
+            ' rows whose well number (field 15) equals this tab's well, in their original order.
+            Do Until iWtmpNr > 10000
                 ' ========= fill table from treatments field ===============
                 If Treatments(iWtmpNr, 15) = iwNr + 1 Then
                     ' Column map, which write_back mirrors: A=15, B=14, C=0, D=9, E=1, F=2, G=5,
@@ -187,6 +189,7 @@ Public Class Managewells
                     If Treatments(iWtmpNr, 7) <> Nothing Then iwstables(iwNr)(iRangeNr, 8).Formula = Treatments(iWtmpNr, 7)
                     If Treatments(iWtmpNr, 8) <> Nothing Then iwstables(iwNr)(iRangeNr, 9).Formula = Treatments(iWtmpNr, 8)
                     If Treatments(iWtmpNr, 10) <> Nothing Then iwstables(iwNr)(iRangeNr, 10).Value = Treatments(iWtmpNr, 10)
+                    shown_rows(iWtmpNr) = True
 
                     iRangeNr = iRangeNr + 1
                 End If
@@ -217,15 +220,16 @@ Public Class Managewells
             iwstables(iwNr) = Wellstable.ActiveWorksheet.Cells("a1:j500")
         Next iwNr
 
-        ' Treatments is rebuilt only from the seven sheets, so any entry not shown in a sheet is
-        ' lost on save. Row 0 stays empty and entries start at row 1; seven sheets of 500 rows
-        ' (3500) fit in the 10000 rows.
+        ' Treatments is rebuilt from the seven sheets, each read as far as fill_wellstable can fill
+        ' it, and the rows that no sheet showed, with a well outside 1 to 7, follow them unchanged.
+        ' Row 0 stays empty and entries start at row 1.
+        Dim before(,) As String = Treatments
         Erase Treatments
         ReDim Treatments(10000, 15)
         iWtmpNr = 1
         For iwNr = 0 To 6
             iRangeNr = 1
-            Do Until iRangeNr > 500
+            Do Until iRangeNr > 10000
                 ' ========= fill treatments field from table =======
                 If iwstables(iwNr)(iRangeNr, 5).Formula <> "" Then
                     Treatments(iWtmpNr, 15) = iwstables(iwNr)(iRangeNr, 0).Formula
@@ -261,6 +265,7 @@ Public Class Managewells
                 iRangeNr = iRangeNr + 1
             Loop
         Next iwNr
+        Keep_unshown_rows(before, shown_rows, iWtmpNr)
         Wellstable.ReleaseLock()
     End Sub
 

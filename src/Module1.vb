@@ -114,4 +114,20 @@ Module Module1
     Public OOoDisp As Object
     Public Const OOoErrorN As Integer = 2000
 
+    ''' <summary>
+    ''' Appends to Treatments, from row target on, the rows of the table from before a wells grid's
+    ''' write-back that the grid did not show, so that its OK keeps them. Rows without a rate are
+    ''' left out, as the grid leaves them out.
+    ''' </summary>
+    Public Sub Keep_unshown_rows(ByVal before(,) As String, ByVal shown() As Boolean, ByVal target As Integer)
+        For row As Integer = 1 To UBound(before, 1)
+            If Not shown(row) And before(row, 2) <> "" Then
+                For col As Integer = 0 To 15
+                    Treatments(target, col) = before(row, col)
+                Next
+                target = target + 1
+            End If
+        Next
+    End Sub
+
 End Module

@@ -48,7 +48,8 @@ Public Class Peggotty
         ' goes to slot 2.
         k = 2
         For m = i To Len(R)
-            If Not (Mid(R, m, 1) = " " Or Mid(R, m, 1) = "-") Then
+            ' A space, a dash or a dot separates the values.
+            If Not (Mid(R, m, 1) = " " Or Mid(R, m, 1) = "-" Or Mid(R, m, 1) = ".") Then
                 pegs(k) = Mid(R, m, 1)
                 ' A digit followed by "0." counts as ten, and those two characters are skipped. So
                 ' "2. 5-10.3" gives 2, 5, 10, 3.
@@ -265,12 +266,14 @@ Public Class Peggotty
     Private Sub pegtimer_tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Pegtimer.Tick
         pegtick = pegtick + 1
         ProgressBar1.Value = Int(pegtick / 3)
-        ' Each tick presses Scroll Lock once, so 301 presses leave its state flipped.
+        ' Each tick presses Scroll Lock once, and the last tick once more, so the 302 presses leave
+        ' its state as it was.
         SendKeys.Send("{SCROLLLOCK}")
 
         ' Stopping above 300 keeps Int(pegtick / 3) at 100 or less, the progress bar's default
         ' Maximum. Tick 301 still gives 100.
         If pegtick > 300 Then
+            SendKeys.Send("{SCROLLLOCK}")
             Pegtimer.Enabled = False
             pegtick = 0
         End If

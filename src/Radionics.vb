@@ -13,8 +13,8 @@ Public Class Radionics
     Inherits System.Windows.Forms.Form
     Private m_ChildFormNumber As Integer
 
-    Declare Function FindWindow Lib "user32.dll" Alias "FindWindowA" (ByVal lpClassName As String, ByVal lpWindowName As String) As Long
-    Declare Function SetFocusAPI Lib "user32.dll" Alias "SetFocus" (ByVal hWnd As Long) As Long   'http://www.vbforums.com/showthread.php?t=499417
+    Declare Function FindWindow Lib "user32.dll" Alias "FindWindowA" (ByVal lpClassName As String, ByVal lpWindowName As String) As IntPtr
+    Declare Function SetFocusAPI Lib "user32.dll" Alias "SetFocus" (ByVal hWnd As IntPtr) As IntPtr   'http://www.vbforums.com/showthread.php?t=499417
     ''' <summary>
     ''' Child window titles are numbered from a counter that only ever grows, so the numbers of
     ''' closed windows are not reused.
@@ -46,10 +46,13 @@ Public Class Radionics
             Dateiname = OpenFileDialog1.FileName
             FileOpen(1, Dateiname, OpenMode.Binary)
             '' additions to old treatment files  
-            ReDim Treatments(10000, 15)
+            ' Read into a table of its own, so that a file that is not a status file leaves the
+            ' current table as it is.
+            Dim loaded(10000, 15) As String
             Dim erg
             Try
-                FileGetObject(1, Treatments)
+                FileGetObject(1, loaded)
+                Treatments = loaded
             Catch
                 erg = MsgBox(Systemmeldung(1), , "Error")
             End Try
@@ -191,7 +194,7 @@ Public Class Radionics
         ' Language detection runs while the first-run test still holds. The same test is repeated
         ' below after FirstRun is set, so this block must stay above it. UI cultures other than
         ' en, de, es, fr and it keep the stored language.
-        If Format(My.Settings.FirstRun, "dd.mm.yyyy") < "01.01.1910" Then
+        If My.Settings.FirstRun < #1/1/1910# Then
             Dim currentClass As String = My.Computer.Info.InstalledUICulture.TwoLetterISOLanguageName
             If currentClass = "en" Then My.Settings.Language = "english"
             If currentClass = "de" Then My.Settings.Language = "deutsch"
@@ -201,7 +204,7 @@ Public Class Radionics
         End If
 
         treatmentscounter = My.Settings.treatmentscounter
-        If Format(My.Settings.FirstRun, "dd.mm.yyyy") < "01.01.1910" Then My.Settings.FirstRun = Date.Now
+        If My.Settings.FirstRun < #1/1/1910# Then My.Settings.FirstRun = Date.Now
 
         Me.WindowState = My.Settings.Windowsize
         ' language and Sanjeevini_on must be set before set_language_radionics, which names the
@@ -317,6 +320,14 @@ Public Class Radionics
     End Sub
 
     ''' <summary>
+    ''' Hands a prepared start, such as one with a maximized window, to the desktop's opener; xdg-open
+    ''' takes the document alone.
+    ''' </summary>
+    Private Sub Open_document(ByVal startInfo As ProcessStartInfo)
+        If Environment.OSVersion.Platform = PlatformID.Win32NT Then Process.Start(startInfo) Else Open_document(startInfo.FileName)
+    End Sub
+
+    ''' <summary>
     ''' Derives the picture paths from the folder of the running module by cutting the module's file
     ''' name off its full path. "C:\App\VRI.exe" gives "C:\App\".
     ''' </summary>
@@ -341,7 +352,7 @@ Public Class Radionics
     ''' every other language gets the English one. Errors in this branch are ignored.
     ''' </summary>
     Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AnalysisChartToolStripMenuItem.Click
-        Dim Winhandle As Long
+        Dim Winhandle As IntPtr
         Dim Winname As String
         Dim startInfo As ProcessStartInfo
         If My.Settings.Studentanalysis = False Then
@@ -349,23 +360,23 @@ Public Class Radionics
                 If language = "english" Then
                     startInfo = New ProcessStartInfo(Patientspfad & "Analysis-Document-english.ods")
                     startInfo.WindowStyle = ProcessWindowStyle.Maximized
-                    Open_document(Patientspfad & "Analysis-Document-english.ods")
+                    Open_document(startInfo)
                 ElseIf language = "deutsch" Then
                     startInfo = New ProcessStartInfo(Patientspfad & "Analyse-Dokument-deutsch.ods")
                     startInfo.WindowStyle = ProcessWindowStyle.Maximized
-                    Open_document(Patientspfad & "Analyse-Dokument-deutsch.ods")
+                    Open_document(startInfo)
                 ElseIf language = "espanol" Or language = "francais" Or language = "italian" Then
                     startInfo = New ProcessStartInfo(Patientspfad & "Analysis-Document-english.ods")
                     startInfo.WindowStyle = ProcessWindowStyle.Maximized
-                    Open_document(Patientspfad & "Analysis-Document-english.ods")
+                    Open_document(startInfo)
                 ElseIf language = "italian" Then
                     startInfo = New ProcessStartInfo(Patientspfad & "Analysis-Document-english.ods")
                     startInfo.WindowStyle = ProcessWindowStyle.Maximized
-                    Open_document(Patientspfad & "Analysis-Document-english.ods")
+                    Open_document(startInfo)
                 ElseIf language = "french" Then
                     startInfo = New ProcessStartInfo(Patientspfad & "Analysis-Document-english.ods")
                     startInfo.WindowStyle = ProcessWindowStyle.Maximized
-                    Open_document(Patientspfad & "Analysis-Document-english.ods")
+                    Open_document(startInfo)
                 Else
                     Winname = vbNullString
                     Winhandle = FindWindow(Winname, "openoffice")
@@ -378,7 +389,7 @@ Public Class Radionics
                 startInfo = New ProcessStartInfo(Patientspfad & "Analysis-Dokument_RA.ods")
                 startInfo.WindowStyle = ProcessWindowStyle.Maximized
 
-                Open_document(Patientspfad & "Analysis-Dokument_RA.ods")
+                Open_document(startInfo)
                 Winname = vbNullString
                 If Environment.OSVersion.Platform = PlatformID.Win32NT Then
                     Winhandle = FindWindow(Winname, "openoffice")
@@ -767,8 +778,13 @@ Public Class Radionics
                 FileGetObject(1, Treatsin)
             Catch
                 erg = MsgBox(Systemmeldung(1), MsgBoxStyle.Critical, "Error")
+                FileClose(1)
+                Exit Sub
             End Try
             FileClose(1)
+        Else
+            ' Nothing chosen: nothing to append and no message.
+            Exit Sub
         End If
         ' The control timer is paused while rows are copied. It is then restored to its previous
         ' state, not simply switched on.
@@ -786,8 +802,7 @@ Public Class Radionics
 
         j = 1
         Try
-            ' Copying stops at the first incoming row with an empty column 2 or column 14. When
-            ' the dialog is cancelled, Treatsin stays empty and nothing is appended.
+            ' Copying stops at the first incoming row with an empty column 2 or column 14.
             Do While Treatsin(j, 2) <> "" And Treatsin(j, 14) <> ""
                 ' erg is reused here as the column index, 0 to 15. All sixteen columns are copied.
                 For erg = 0 To 15
@@ -812,7 +827,7 @@ Public Class Radionics
     Private Sub ToolStripMenuItem8_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuItem8.Click
         Dim select_directory As String
         Try
-            FolderBrowserDialog1.ShowDialog()
+            If FolderBrowserDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
             select_directory = FolderBrowserDialog1.SelectedPath
             ' The system's separator is appended unless the path already ends in one, so a drive root
             ' such as "E:\" is kept as it is.
@@ -942,6 +957,10 @@ Public Class Radionics
             For i = 1 To 98
                 If Wishtemp(i) = Nothing Then Exit For
                 SSC(j, i) = Wishtemp(i)
+            Next i
+            ' The rest of the row is cleared, so that no raw entry stays after the collected ones.
+            For i = i To 100
+                SSC(j, i) = Nothing
             Next i
             ' The pass ends at the first row with an empty label, or after row 98.
             If SSC((j + 1), 0) = "" Then Exit For

@@ -15,8 +15,8 @@ Public Partial Class Sanjeevini
         Dim sanjeevinicounter As Integer, Spic_cell As Integer
         Dim arrayelementnumber As Integer
         Dim Spic_arraystring() As Object
-        ' Spic_array always returns 31 slots, with unused ones left as Nothing, which ends the
-        ' loop below.
+        ' Spic_array returns a slot for every code it can find and one more, with unused ones left
+        ' as Nothing, which ends the loop below.
         Spic_arraystring = Spic_array(Spic)                                         ' converting Batchstring to an array of splitted Frequnecy-Names
         ' The form must be showing before the loop, because each card is only displayed while
         ' Sanjeevini_singleTreatment waits on the timer.
@@ -54,14 +54,15 @@ Public Partial Class Sanjeevini
         Me.Hide()
     End Sub
     ''' <summary>
-    ''' Returns a 31-slot array in fixed order: all BPS codes, then DS, then SSC, each in ascending
+    ''' Returns a 484-slot array in fixed order: all BPS codes, then DS, then SSC, each in ascending
     ''' number, whatever order the batch lists them in. Leading zeros are dropped, e.g. "DS007"
     ''' becomes "DS7".
     ''' </summary>
     Function Spic_array(ByVal spic As String)
         'converts Batchstring to an array of splitted esclems
         Dim number As Integer, spic_number As Integer
-        Dim cstring(30) As String
+        ' 483 spellings can match, one slot each; the last slot stays Nothing to end the batch.
+        Dim cstring(483) As String
         spic_number = 0
 
         ' A code counts only when a space, comma or semicolon follows it. The added space lets the

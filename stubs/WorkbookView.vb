@@ -112,7 +112,9 @@ Namespace SpreadsheetGear.Windows.Forms
             If _locks > 0 OrElse _active Is Nothing Then Exit Sub
             _showing = True
             _tabs.SelectedIndex = _workbook.Sheets.IndexOf(_active)
-            If _grid.RowCount <> ShownRows Then _grid.RowCount = ShownRows
+            ' At least ShownRows rows, and one empty row after the last filled one.
+            Dim rows As Integer = Math.Max(ShownRows, _active.Values.Keys.Select(Function(p) p.Y + 2).DefaultIfEmpty(0).Max())
+            If _grid.RowCount <> rows Then _grid.RowCount = rows
             For c As Integer = 0 To ShownColumns - 1
                 Dim width As Double = 8.43
                 _active.Widths.TryGetValue(c, width)
@@ -121,7 +123,7 @@ Namespace SpreadsheetGear.Windows.Forms
                 _active.Alignments.TryGetValue(c, align)
                 _grid.Columns(c).DefaultCellStyle.Alignment = If(align = HAlign.Center, DataGridViewContentAlignment.MiddleCenter, If(align = HAlign.Right, DataGridViewContentAlignment.MiddleRight, DataGridViewContentAlignment.MiddleLeft))
             Next
-            For r As Integer = 0 To ShownRows - 1
+            For r As Integer = 0 To rows - 1
                 _grid.Rows(r).HeaderCell.Value = CStr(r + 1)
                 For c As Integer = 0 To ShownColumns - 1
                     _grid(c, r).Value = _active.Text(r, c)

@@ -20,10 +20,12 @@ Public Class FileMenuTests
         Ui(Sub()
                Dim file As String = Path.Combine(Data, "Treatments", "plain.trm")
                IO.File.WriteAllText(file, "not a table")
+               Rows(Row("1", "Anna", "123"))
                Messages.Clear()
                Answer(file, DialogResult.OK)
                Forms.Radionics.LoadInstrumentStatusToolStripMenuItem.PerformClick()
                Assert.Equal({Systemmeldung(1)}, Messages)
+               Assert.Equal("123", Rates())
            End Sub)
     End Sub
 

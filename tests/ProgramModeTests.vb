@@ -53,7 +53,7 @@ Public Class ProgramModeTests
     Public Sub A_Peggotty_row_shows_the_pegs_of_its_rate_with_the_name_and_colour()
         Ui(Sub()
                Dim front As Delawarr = Forms.Delawarr
-               Rows(Row("1", "Emil", "3 7", base:="Peggotty", colour:="blue"))
+               Rows(Row("1", "Emil", "3 7", base:="Peggotty", colour:="blue"), Row("1", "Emil", "2. 5-10.3", base:="Peggotty"))
                complexity = 1
                front.set_complexity()
                Pump(300)
@@ -69,10 +69,14 @@ Public Class ProgramModeTests
                                                   board.pegtick = 300
                                               End Sub)
                Tick(front.Controltimer)
-               watch.Stop()
                Assert.Equal({"OvalShape2@202,27", "OvalShape3@77,52", "Emil/Blue"}, shown.Take(3))
                Assert.False(board.Visible)
                Assert.Equal("0", Treatments(1, 7))
+               ' The dot after a single digit separates, as a space or a dash does.
+               shown.Clear()
+               Tick(front.Controltimer)
+               watch.Stop()
+               Assert.Equal({"OvalShape2@227,27", "OvalShape3@127,52", "OvalShape4@2,77", "OvalShape5@202,102"}, shown.Take(4))
                Stop_program(front)
            End Sub)
     End Sub
@@ -100,6 +104,9 @@ Public Class ProgramModeTests
                Assert.Equal({"BPS2", "DS5", "DS5", "DS1", "DS2", "BP3", "BP7"}, cards.Select(Function(c) c.Split("/"c)(0)))
                Assert.All(cards, Sub(c) Assert.EndsWith("/Fritz/LightYellow", c))
                Assert.False(sheet.Visible)
+               ' A batch of more codes than 31 keeps each of them.
+               Dim batch() As String = Enumerable.Range(1, 40).Select(Function(n) "DS" & n).ToArray()
+               Assert.Equal(batch, CType(sheet.Spic_array(String.Join(" ", batch)), String()).TakeWhile(Function(c) c IsNot Nothing))
                Stop_program(front)
            End Sub)
     End Sub

@@ -16,12 +16,15 @@ Public Class StartTests
                ' A start with the stored language deutsch and the advanced functions on names every item in it;
                ' it reads Sanjeevini.csv anew, as a first start does.
                Settings.Language = "deutsch"
+               ' A first run at minute 00 of the first of a month is no new first run.
+               Settings.FirstRun = New Date(2026, 3, 1, 9, 0, 0)
                Sanjeevini_on = False
                SSC = New String(100, 100) {}
                GetType(Radionics).GetMethod("Radionics_Load", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(main, {main, EventArgs.Empty})
                Assert.Equal("Programm", main.Programmenu.Text)
                Assert.Equal("Start Programm", Systemmeldung(11))
                Assert.Equal("Lade Balancierungen aus USB-Transfer", main.ToolStripMenuItem1.Text)
+               Assert.Equal(New Date(2026, 3, 1, 9, 0, 0), Settings.FirstRun)
                Settings.Language = "english"
                language = "english"
                main.set_language_radionics()

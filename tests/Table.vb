@@ -8,6 +8,14 @@ Friend Module Table
         Next
     End Sub
 
+    ''' <summary>Empties the table and puts count rows of well 1, with the rates 1 to count.</summary>
+    Public Sub Rows_of_well_1(ByVal count As Integer)
+        Rows()
+        For r As Integer = 1 To count
+            Put(r, Row("1", "Anna", CStr(r)))
+        Next
+    End Sub
+
     ''' <summary>One row: well, name, rate, base, colour, repetitions, pause (h), next time.</summary>
     Public Function Row(ByVal well As String, ByVal name As String, ByVal rate As String, Optional ByVal base As String = "10", Optional ByVal colour As String = "", Optional ByVal repetitions As String = "", Optional ByVal pause As String = "", Optional ByVal nexttime As String = "") As String()
         Return {well, name, rate, base, colour, repetitions, pause, nexttime}

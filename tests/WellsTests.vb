@@ -7,6 +7,7 @@ Public Class WellsTests
     Public Sub Edit_treatment_file_shows_wells_1_to_7_and_OK_writes_the_typed_cell_back()
         Ui(Sub()
                Rows(Row("1", "Anna", "123"), Row("9", "Area", "999"), Row("2", "Ben", "456"))
+               Put(1001, Row("3", "Late", "1001"))
                Treatments(3, 5) = "calm"
                Forms.Radionics.EditTreatmentFileToolStripMenuItem1.PerformClick()
                Dim edit As Allwells = Forms.Allwells
@@ -15,9 +16,15 @@ Public Class WellsTests
                Assert.Equal("456", cells(5, 2).Value)
                cells(5, 2).Value = "4567"
                edit.Button1.PerformClick()
-               Assert.Equal("123 4567", Rates())
+               ' The rows that the grid does not show, of well 9 or past row 1000, follow unchanged.
+               Assert.Equal("123 4567 999 1001", Rates())
                Assert.Equal("2", Treatments(2, 15))
                Assert.Equal("calm", Treatments(2, 5))
+               ' All of the grid's rows are written back, past row 500 too.
+               Rows_of_well_1(600)
+               Forms.Radionics.EditTreatmentFileToolStripMenuItem1.PerformClick()
+               Forms.Allwells.Button1.PerformClick()
+               Assert.Equal("600", Treatments(600, 2))
            End Sub)
     End Sub
 
@@ -50,18 +57,25 @@ Public Class WellsTests
     <Fact>
     Public Sub Manage_wells_puts_each_row_on_its_well_s_sheet_opens_at_the_well_clicked_on_the_front_panel_and_OK_rebuilds_the_table()
         Ui(Sub()
-               Rows(Row("3", "Carl", "333"), Row("1", "Anna", "111"), Row("3", "Cora", "334"))
+               Rows(Row("3", "Carl", "333"), Row("1", "Anna", "111"), Row("3", "Cora", "334"), Row("9", "Area", "999"))
+               Put(1001, Row("3", "Late", "1001"))
                Click(Forms.Delawarr.light3)
                Dim manage As Managewells = Forms.Managewells
                Dim book As SpreadsheetGear.IWorkbook = manage.Wellstable.ActiveWorkbook
                Assert.Same(book.Worksheets(2), manage.Wellstable.ActiveWorksheet)
                Assert.Equal("111", book.Worksheets(0).Cells("a1:j500")(1, 5).Formula)
-               Assert.Equal({"333", "334", ""}, Enumerable.Range(1, 3).Select(Function(r) book.Worksheets(2).Cells("a1:j500")(r, 5).Formula))
+               Assert.Equal({"333", "334", "1001", ""}, Enumerable.Range(1, 4).Select(Function(r) book.Worksheets(2).Cells("a1:j500")(r, 5).Formula))
                Dim cells As DataGridView = Grid(manage.Wellstable)
                Assert.Equal("Cora", cells(1, 2).Value)
                manage.Button1.PerformClick()
-               Assert.Equal("111 333 334", Rates())
+               ' Row 1001 is on its well's sheet; the row of well 9, on none, follows unchanged.
+               Assert.Equal("111 333 334 1001 999", Rates())
                Assert.Equal("Cora", Treatments(3, 14))
+               ' A sheet is written back past its row 500 too.
+               Rows_of_well_1(600)
+               Forms.Radionics.ManageWellsToolStripMenuItem.PerformClick()
+               Forms.Managewells.Button1.PerformClick()
+               Assert.Equal("600", Treatments(600, 2))
                well = 0
            End Sub)
     End Sub
