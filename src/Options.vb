@@ -440,7 +440,7 @@ Public Class Options
     ''' Bound to Click rather than CheckedChanged, so setting Checked in Options_Load does not bring
     ''' up the restart prompt. By the time Click runs, Checked already holds the new value.
     ''' </summary>
-    Private Sub Advanced_functions_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Advanced_functions.Click
+    Private Sub Advanced_functions_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Advanced_functions.Click
         Dim mess As String = "The Virtual Radionic Instrument will be restarted. Do you want to continue?"
         If language = "english" Then mess = "The Virtual Radionic Instrument will be restarted. Do you want to continue?"
         If language = "deutsch" Then mess = "Das Instrument muß neu gestartet werden. Wollen Sie fortfahren!"

@@ -44,14 +44,14 @@ Partial Class Radionics
         Me.ManageWellsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator18 = New System.Windows.Forms.ToolStripSeparator()
         Me.ToolStripSeparator14 = New System.Windows.Forms.ToolStripSeparator()
-        Me.ToolStripMenuItem8 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.SaveTreatmentTableOnUSBToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.LoadTreatmentsFromUSBToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator19 = New System.Windows.Forms.ToolStripSeparator()
         Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator()
         Me.AutoloadTreatmentsFromSheetsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator15 = New System.Windows.Forms.ToolStripSeparator()
         Me.ToolStripSeparator10 = New System.Windows.Forms.ToolStripSeparator()
-        Me.ToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.SaveTreatmentsFromSheetsToUSBToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator16 = New System.Windows.Forms.ToolStripSeparator()
         Me.ToolStripSeparator17 = New System.Windows.Forms.ToolStripSeparator()
         Me.MarkAllTreatmentsInSheetsAsDoneToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -61,11 +61,11 @@ Partial Class Radionics
         Me.AnalysisChartToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.DowsingChartToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator9 = New System.Windows.Forms.ToolStripSeparator()
-        Me.ToolStripMenuItem7 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ManageWellsToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.OptionMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.AboutToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.LookForUpdatesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator11 = New System.Windows.Forms.ToolStripSeparator()
-        Me.AboutToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.AboutToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.EditMenu = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator3 = New System.Windows.Forms.ToolStripSeparator()
         Me.SaveAsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -183,7 +183,7 @@ Partial Class Radionics
         '
         'Programmenu
         '
-        Me.Programmenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SaveTreatmentFileToolStripMenuItem1, Me.LoadTreatmentFileToolStripMenuItem1, Me.ToolStripSeparator13, Me.ToolStripSeparator12, Me.EditTreatmentFileToolStripMenuItem1, Me.ManageWellsToolStripMenuItem, Me.ToolStripSeparator18, Me.ToolStripSeparator14, Me.ToolStripMenuItem8, Me.ToolStripMenuItem1, Me.ToolStripSeparator19, Me.ToolStripSeparator2, Me.AutoloadTreatmentsFromSheetsToolStripMenuItem, Me.ToolStripSeparator15, Me.ToolStripSeparator10, Me.ToolStripMenuItem2, Me.ToolStripSeparator16, Me.ToolStripSeparator17, Me.MarkAllTreatmentsInSheetsAsDoneToolStripMenuItem, Me.UnmarkAllTreatmentsInSheetsToolStripMenuItem})
+        Me.Programmenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SaveTreatmentFileToolStripMenuItem1, Me.LoadTreatmentFileToolStripMenuItem1, Me.ToolStripSeparator13, Me.ToolStripSeparator12, Me.EditTreatmentFileToolStripMenuItem1, Me.ManageWellsToolStripMenuItem, Me.ToolStripSeparator18, Me.ToolStripSeparator14, Me.SaveTreatmentTableOnUSBToolStripMenuItem, Me.LoadTreatmentsFromUSBToolStripMenuItem, Me.ToolStripSeparator19, Me.ToolStripSeparator2, Me.AutoloadTreatmentsFromSheetsToolStripMenuItem, Me.ToolStripSeparator15, Me.ToolStripSeparator10, Me.SaveTreatmentsFromSheetsToUSBToolStripMenuItem, Me.ToolStripSeparator16, Me.ToolStripSeparator17, Me.MarkAllTreatmentsInSheetsAsDoneToolStripMenuItem, Me.UnmarkAllTreatmentsInSheetsToolStripMenuItem})
         Me.Programmenu.Font = New System.Drawing.Font("Tahoma", 7.8!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Programmenu.ForeColor = System.Drawing.Color.White
         Me.Programmenu.Name = "Programmenu"
@@ -238,19 +238,19 @@ Partial Class Radionics
         Me.ToolStripSeparator14.Name = "ToolStripSeparator14"
         Me.ToolStripSeparator14.Size = New System.Drawing.Size(330, 6)
         '
-        'ToolStripMenuItem8
+        'SaveTreatmentTableOnUSBToolStripMenuItem
         '
-        Me.ToolStripMenuItem8.Image = My.Resources.arrow_first
-        Me.ToolStripMenuItem8.Name = "ToolStripMenuItem8"
-        Me.ToolStripMenuItem8.Size = New System.Drawing.Size(333, 22)
-        Me.ToolStripMenuItem8.Text = "Save Treatment Table of VRI on USB"
+        Me.SaveTreatmentTableOnUSBToolStripMenuItem.Image = My.Resources.arrow_first
+        Me.SaveTreatmentTableOnUSBToolStripMenuItem.Name = "SaveTreatmentTableOnUSBToolStripMenuItem"
+        Me.SaveTreatmentTableOnUSBToolStripMenuItem.Size = New System.Drawing.Size(333, 22)
+        Me.SaveTreatmentTableOnUSBToolStripMenuItem.Text = "Save Treatment Table of VRI on USB"
         '
-        'ToolStripMenuItem1
+        'LoadTreatmentsFromUSBToolStripMenuItem
         '
-        Me.ToolStripMenuItem1.Image = My.Resources.arrow_out
-        Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
-        Me.ToolStripMenuItem1.Size = New System.Drawing.Size(333, 22)
-        Me.ToolStripMenuItem1.Text = "Load Treatments from USB"
+        Me.LoadTreatmentsFromUSBToolStripMenuItem.Image = My.Resources.arrow_out
+        Me.LoadTreatmentsFromUSBToolStripMenuItem.Name = "LoadTreatmentsFromUSBToolStripMenuItem"
+        Me.LoadTreatmentsFromUSBToolStripMenuItem.Size = New System.Drawing.Size(333, 22)
+        Me.LoadTreatmentsFromUSBToolStripMenuItem.Text = "Load Treatments from USB"
         '
         'ToolStripSeparator19
         '
@@ -279,12 +279,12 @@ Partial Class Radionics
         Me.ToolStripSeparator10.Name = "ToolStripSeparator10"
         Me.ToolStripSeparator10.Size = New System.Drawing.Size(330, 6)
         '
-        'ToolStripMenuItem2
+        'SaveTreatmentsFromSheetsToUSBToolStripMenuItem
         '
-        Me.ToolStripMenuItem2.Image = My.Resources.card_edit
-        Me.ToolStripMenuItem2.Name = "ToolStripMenuItem2"
-        Me.ToolStripMenuItem2.Size = New System.Drawing.Size(333, 22)
-        Me.ToolStripMenuItem2.Text = "Save Treatments from Sheets to USB"
+        Me.SaveTreatmentsFromSheetsToUSBToolStripMenuItem.Image = My.Resources.card_edit
+        Me.SaveTreatmentsFromSheetsToUSBToolStripMenuItem.Name = "SaveTreatmentsFromSheetsToUSBToolStripMenuItem"
+        Me.SaveTreatmentsFromSheetsToUSBToolStripMenuItem.Size = New System.Drawing.Size(333, 22)
+        Me.SaveTreatmentsFromSheetsToUSBToolStripMenuItem.Text = "Save Treatments from Sheets to USB"
         '
         'ToolStripSeparator16
         '
@@ -313,7 +313,7 @@ Partial Class Radionics
         'HelpMenu
         '
         Me.HelpMenu.BackColor = System.Drawing.Color.Black
-        Me.HelpMenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ManualToolStripMenuItem, Me.AnalysisChartToolStripMenuItem, Me.DowsingChartToolStripMenuItem, Me.ToolStripSeparator9, Me.ToolStripMenuItem7, Me.OptionMenuItem, Me.AboutToolStripMenuItem1, Me.ToolStripSeparator11, Me.AboutToolStripMenuItem2})
+        Me.HelpMenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ManualToolStripMenuItem, Me.AnalysisChartToolStripMenuItem, Me.DowsingChartToolStripMenuItem, Me.ToolStripSeparator9, Me.ManageWellsToolStripMenuItem1, Me.OptionMenuItem, Me.LookForUpdatesToolStripMenuItem, Me.ToolStripSeparator11, Me.AboutToolStripMenuItem})
         Me.HelpMenu.Font = New System.Drawing.Font("Tahoma", 8.400001!, System.Drawing.FontStyle.Bold)
         Me.HelpMenu.ForeColor = System.Drawing.Color.White
         Me.HelpMenu.Name = "HelpMenu"
@@ -346,12 +346,12 @@ Partial Class Radionics
         Me.ToolStripSeparator9.Name = "ToolStripSeparator9"
         Me.ToolStripSeparator9.Size = New System.Drawing.Size(177, 6)
         '
-        'ToolStripMenuItem7
+        'ManageWellsToolStripMenuItem1
         '
-        Me.ToolStripMenuItem7.Name = "ToolStripMenuItem7"
-        Me.ToolStripMenuItem7.Size = New System.Drawing.Size(180, 22)
-        Me.ToolStripMenuItem7.Text = "Manage Wells"
-        Me.ToolStripMenuItem7.Visible = False
+        Me.ManageWellsToolStripMenuItem1.Name = "ManageWellsToolStripMenuItem1"
+        Me.ManageWellsToolStripMenuItem1.Size = New System.Drawing.Size(180, 22)
+        Me.ManageWellsToolStripMenuItem1.Text = "Manage Wells"
+        Me.ManageWellsToolStripMenuItem1.Visible = False
         '
         'OptionMenuItem
         '
@@ -360,24 +360,24 @@ Partial Class Radionics
         Me.OptionMenuItem.Size = New System.Drawing.Size(180, 22)
         Me.OptionMenuItem.Text = "Options"
         '
-        'AboutToolStripMenuItem1
+        'LookForUpdatesToolStripMenuItem
         '
-        Me.AboutToolStripMenuItem1.Name = "AboutToolStripMenuItem1"
-        Me.AboutToolStripMenuItem1.Size = New System.Drawing.Size(180, 22)
-        Me.AboutToolStripMenuItem1.Text = "Look for Updates"
-        Me.AboutToolStripMenuItem1.Visible = False
+        Me.LookForUpdatesToolStripMenuItem.Name = "LookForUpdatesToolStripMenuItem"
+        Me.LookForUpdatesToolStripMenuItem.Size = New System.Drawing.Size(180, 22)
+        Me.LookForUpdatesToolStripMenuItem.Text = "Look for Updates"
+        Me.LookForUpdatesToolStripMenuItem.Visible = False
         '
         'ToolStripSeparator11
         '
         Me.ToolStripSeparator11.Name = "ToolStripSeparator11"
         Me.ToolStripSeparator11.Size = New System.Drawing.Size(177, 6)
         '
-        'AboutToolStripMenuItem2
+        'AboutToolStripMenuItem
         '
-        Me.AboutToolStripMenuItem2.Image = My.Resources.info
-        Me.AboutToolStripMenuItem2.Name = "AboutToolStripMenuItem2"
-        Me.AboutToolStripMenuItem2.Size = New System.Drawing.Size(180, 22)
-        Me.AboutToolStripMenuItem2.Text = "About"
+        Me.AboutToolStripMenuItem.Image = My.Resources.info
+        Me.AboutToolStripMenuItem.Name = "AboutToolStripMenuItem"
+        Me.AboutToolStripMenuItem.Size = New System.Drawing.Size(180, 22)
+        Me.AboutToolStripMenuItem.Text = "About"
         '
         'EditMenu
         '
@@ -566,9 +566,9 @@ Partial Class Radionics
     Friend WithEvents AnalysisChartToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DowsingChartToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents AboutToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents AboutToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LookForUpdatesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ManageWellsToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents Programmenu As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SaveTreatmentFileToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
@@ -586,13 +586,13 @@ Partial Class Radionics
     Friend WithEvents MarkAllTreatmentsInSheetsAsDoneToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator14 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ToolStripSeparator15 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaveTreatmentsFromSheetsToUSBToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LoadTreatmentsFromUSBToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator16 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ToolStripSeparator17 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ToolStripSeparator13 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ToolStripSeparator18 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents ToolStripMenuItem8 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaveTreatmentTableOnUSBToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents UnmarkAllTreatmentsInSheetsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator19 As System.Windows.Forms.ToolStripSeparator
 End Class

@@ -61,7 +61,7 @@ Public Class Radionics
 
     End Sub
 
-    Private Sub SaveAsToolStripMenuItem_Click(ByVal sender As System.Object, _
+    Private Sub SaveInstrumentStatusToolStripMenuItem_Click(ByVal sender As System.Object, _
        ByVal e As System.EventArgs) Handles SaveInstrumentStatusToolStripMenuItem.Click
 
         Dim OpenFileDialog1 As New SaveFileDialog
@@ -251,18 +251,18 @@ Public Class Radionics
             AutoloadTreatmentsFromSheetsToolStripMenuItem.Visible = False
             ToolStripSeparator15.Visible = False
             ToolStripSeparator10.Visible = False
-            ToolStripMenuItem2.Visible = False
-            ToolStripMenuItem1.Visible = False
+            SaveTreatmentsFromSheetsToUSBToolStripMenuItem.Visible = False
+            LoadTreatmentsFromUSBToolStripMenuItem.Visible = False
             AutoloadTreatmentsFromSheetsToolStripMenuItem.Visible = False
             ToolStripSeparator16.Visible = False
             ToolStripSeparator17.Visible = False
             MarkAllTreatmentsInSheetsAsDoneToolStripMenuItem.Visible = False
-            ToolStripMenuItem2.Text = ""
-            ToolStripMenuItem1.Text = ""
+            SaveTreatmentsFromSheetsToUSBToolStripMenuItem.Text = ""
+            LoadTreatmentsFromUSBToolStripMenuItem.Text = ""
             MarkAllTreatmentsInSheetsAsDoneToolStripMenuItem.Text = ""
             AutoloadTreatmentsFromSheetsToolStripMenuItem.Text = ""
             UnmarkAllTreatmentsInSheetsToolStripMenuItem.Visible = False
-            ToolStripMenuItem8.Visible = False
+            SaveTreatmentTableOnUSBToolStripMenuItem.Visible = False
             ToolStripSeparator17.Visible = False
             ToolStripSeparator16.Visible = False
             ToolStripSeparator10.Visible = False
@@ -277,14 +277,14 @@ Public Class Radionics
     ''' Managewells is brought to the front last, so the maximized Delawarr window behind it does
     ''' not cover it.
     ''' </summary>
-    Sub Call_Managewells() Handles ToolStripMenuItem7.Click, ManageWellsToolStripMenuItem.Click
+    Sub Call_Managewells() Handles ManageWellsToolStripMenuItem1.Click, ManageWellsToolStripMenuItem.Click
         Managewells.Show()
         Managewells.WindowState = System.Windows.Forms.FormWindowState.Normal
         Delawarr.WindowState = System.Windows.Forms.FormWindowState.Maximized
         Managewells.BringToFront()
     End Sub
 
-    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem2.Click
+    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
         About.Show()
     End Sub
 
@@ -292,7 +292,7 @@ Public Class Radionics
     ''' Only "deutsch" gets the German handbook. All other languages, including unknown values, fall
     ''' back to English.
     ''' </summary>
-    Private Sub ContentsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ManualToolStripMenuItem.Click
+    Private Sub ManualToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ManualToolStripMenuItem.Click
         Try
             If language = "english" Then
                 Open_document(Manualpfad & "Virtual Radionic Instrument Handbook.pdf")
@@ -351,7 +351,7 @@ Public Class Radionics
     ''' Opens the analysis spreadsheet with its associated program. German gets its own sheet, and
     ''' every other language gets the English one. Errors in this branch are ignored.
     ''' </summary>
-    Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AnalysisChartToolStripMenuItem.Click
+    Private Sub AnalysisChartToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AnalysisChartToolStripMenuItem.Click
         Dim Winhandle As IntPtr
         Dim Winname As String
         Dim startInfo As ProcessStartInfo
@@ -405,7 +405,7 @@ Public Class Radionics
         End If
     End Sub
 
-    Private Sub ToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DowsingChartToolStripMenuItem.Click
+    Private Sub DowsingChartToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DowsingChartToolStripMenuItem.Click
         Try
             If language = "english" Then
                 Open_document(Manualpfad & "Dowsing_Chart_english.pdf")
@@ -474,7 +474,7 @@ Public Class Radionics
     ''' Replaces the whole treatment table with the rows of a CSV file. The field order must mirror
     ''' the save routine: well, name, then columns 0, 9, 1, 2, 5, 6, 7, 8, 10.
     ''' </summary>
-    Private Sub LoadTreamtmentfile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoadTreatmentFileToolStripMenuItem1.Click
+    Private Sub LoadTreatmentFileToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoadTreatmentFileToolStripMenuItem1.Click
         Dim Dateiname As String
         Dim Komma As String
         Dim i, j As Integer
@@ -551,7 +551,7 @@ Public Class Radionics
 
     End Sub
 
-    Private Sub PrintSetupToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditTreatmentFileToolStripMenuItem1.Click
+    Private Sub EditTreatmentFileToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditTreatmentFileToolStripMenuItem1.Click
         Allwells.Show()
     End Sub
 
@@ -744,7 +744,7 @@ Public Class Radionics
         Delawarr.auto_collect_treatments(0)
     End Sub
 
-    Private Sub ToolStripMenuItem2_Click_1(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuItem2.Click
+    Private Sub SaveTreatmentsFromSheetsToUSBToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles SaveTreatmentsFromSheetsToUSBToolStripMenuItem.Click
         Delawarr.auto_collect_treatments(2)
     End Sub
 
@@ -756,7 +756,7 @@ Public Class Radionics
     ''' Appends the rows of a USB transfer file (.out, written by the USB save routine) after the
     ''' last filled row. It does not replace the table.
     ''' </summary>
-    Private Sub ToolStripMenuItem1_Click_1(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuItem1.Click
+    Private Sub LoadTreatmentsFromUSBToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles LoadTreatmentsFromUSBToolStripMenuItem.Click
         Dim Dateiname As String
         Dim OpenFileDialog1 As New OpenFileDialog
         ' The incoming rows are limited to indices 0 to 1000. A larger file throws, and the loop
@@ -824,7 +824,7 @@ Public Class Radionics
     ''' Writes the whole table as VRI.out in the chosen folder. That fixed name is the .out file the
     ''' USB load routine picks up.
     ''' </summary>
-    Private Sub ToolStripMenuItem8_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuItem8.Click
+    Private Sub SaveTreatmentTableOnUSBToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles SaveTreatmentTableOnUSBToolStripMenuItem.Click
         Dim select_directory As String
         Try
             If FolderBrowserDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
@@ -985,7 +985,7 @@ Public Class Radionics
             EditTreatmentFileToolStripMenuItem1.Text = "Programmtabelle bearbeiten"
             LoadTreatmentFileToolStripMenuItem1.Text = "Programmtabelle laden"
             ResetInstrumentToolStripMenuItem1.Text = "Instrument neu starten"
-            ToolStripMenuItem8.Text = "Programmtabelle des VRI auf USB speichern"
+            SaveTreatmentTableOnUSBToolStripMenuItem.Text = "Programmtabelle des VRI auf USB speichern"
             UnmarkAllTreatmentsInSheetsToolStripMenuItem.Text = "Markierungen bei allen Balancierung in Analyseblättern löschen"
             ExitToolStripMenuItem1.Text = "Beenden"
             ViewMenu.Text = "Ansicht"
@@ -996,8 +996,8 @@ Public Class Radionics
             AnalysisChartToolStripMenuItem.Text = "Vorlage für Analysen"
             DowsingChartToolStripMenuItem.Text = "Pendeltafel"
             ManageWellsToolStripMenuItem.Text = "Verwaltung Ein-/Ausgabefelder"
-            AboutToolStripMenuItem1.Text = "Suche nach Updates"
-            AboutToolStripMenuItem2.Text = "Info"
+            LookForUpdatesToolStripMenuItem.Text = "Suche nach Updates"
+            AboutToolStripMenuItem.Text = "Info"
             OptionMenuItem.Text = "Einstellungen"
             Systemmeldung(1) = "*.trm Datei hat kein gültiges Format! Ladevorgang abgebrochen"
             ' Entries 2, 4, 6 and 15 are file dialog filters, so they must keep the "text|pattern"
@@ -1022,8 +1022,8 @@ Public Class Radionics
             Systemmeldung(17) = "Analyse-Blatt der School of Radionic Association konnte nicht gefunden werden"
             If Sanjeevini_on = True Then
                 AutoloadTreatmentsFromSheetsToolStripMenuItem.Text = "Balancierungen aus den Balancierungsblätter jetzt ins VRI laden"
-                ToolStripMenuItem2.Text = "Speichere Balancierungen aus den Balancierungsblätter für USB-Transfer"
-                ToolStripMenuItem1.Text = "Lade Balancierungen aus USB-Transfer"
+                SaveTreatmentsFromSheetsToUSBToolStripMenuItem.Text = "Speichere Balancierungen aus den Balancierungsblätter für USB-Transfer"
+                LoadTreatmentsFromUSBToolStripMenuItem.Text = "Lade Balancierungen aus USB-Transfer"
                 MarkAllTreatmentsInSheetsAsDoneToolStripMenuItem.Text = "Markieren aller Balancierungen in den Balancierungsblätter als durchgeführt ohne Einlesen"
             End If
         End If
@@ -1040,7 +1040,7 @@ Public Class Radionics
             EditTreatmentFileToolStripMenuItem1.Text = "Edit Treatment File"
             LoadTreatmentFileToolStripMenuItem1.Text = "Load Treatment File"
             ResetInstrumentToolStripMenuItem1.Text = "Reset Instrument"
-            ToolStripMenuItem8.Text = "Save Treatment Table of VRI on USB"
+            SaveTreatmentTableOnUSBToolStripMenuItem.Text = "Save Treatment Table of VRI on USB"
             UnmarkAllTreatmentsInSheetsToolStripMenuItem.Text = "Unmark all Treatments in Sheets"
             ExitToolStripMenuItem1.Text = "Exit"
             ViewMenu.Text = "View"
@@ -1051,8 +1051,8 @@ Public Class Radionics
             AnalysisChartToolStripMenuItem.Text = "Analysis-Chart"
             DowsingChartToolStripMenuItem.Text = "Dowsing-Chart"
             ManageWellsToolStripMenuItem.Text = "Manage Wells"
-            AboutToolStripMenuItem1.Text = "Look for Updates"
-            AboutToolStripMenuItem2.Text = "About"
+            LookForUpdatesToolStripMenuItem.Text = "Look for Updates"
+            AboutToolStripMenuItem.Text = "About"
             OptionMenuItem.Text = "Options"
             Systemmeldung(1) = "*.trm file seems not to a valid file! Loading aborted."
             Systemmeldung(2) = "Treatments Files (*.trm)|*.trm|All Files (*.*)|*.*"
@@ -1073,8 +1073,8 @@ Public Class Radionics
             Systemmeldung(17) = "Analysis-Sheet of the School of Radionic Association is not available"
             If Sanjeevini_on = True Then
                 AutoloadTreatmentsFromSheetsToolStripMenuItem.Text = "Load Treatments from Treatment-Sheets into VRI now"
-                ToolStripMenuItem2.Text = "Save Treatments from Sheets to USB"
-                ToolStripMenuItem1.Text = "Load Treatments from USB"
+                SaveTreatmentsFromSheetsToUSBToolStripMenuItem.Text = "Save Treatments from Sheets to USB"
+                LoadTreatmentsFromUSBToolStripMenuItem.Text = "Load Treatments from USB"
                 MarkAllTreatmentsInSheetsAsDoneToolStripMenuItem.Text = "Mark all Treatments in Sheets as done only without input in VRI"
             End If
         End If
@@ -1090,7 +1090,7 @@ Public Class Radionics
             EditTreatmentFileToolStripMenuItem1.Text = "Revisar tabla de programma"
             LoadTreatmentFileToolStripMenuItem1.Text = "Carga tabla de programma"
             ResetInstrumentToolStripMenuItem1.Text = "Reinicializar el instrumento"
-            ToolStripMenuItem8.Text = "Salvaguarda tabla de programma a USB"
+            SaveTreatmentTableOnUSBToolStripMenuItem.Text = "Salvaguarda tabla de programma a USB"
             UnmarkAllTreatmentsInSheetsToolStripMenuItem.Text = "Desmarcar todos los Tratamientos en la Hoja de Análisis"
             ExitToolStripMenuItem1.Text = "Cierre"
             ViewMenu.Text = "Vista"
@@ -1101,8 +1101,8 @@ Public Class Radionics
             AnalysisChartToolStripMenuItem.Text = "Formulario analysis"
             DowsingChartToolStripMenuItem.Text = "Tablero del Pendulo"
             ManageWellsToolStripMenuItem.Text = "Revisar programma del No."
-            AboutToolStripMenuItem1.Text = "Buscar actualizaciónes"
-            AboutToolStripMenuItem2.Text = "Info"
+            LookForUpdatesToolStripMenuItem.Text = "Buscar actualizaciónes"
+            AboutToolStripMenuItem.Text = "Info"
             OptionMenuItem.Text = "Opciones"
             Systemmeldung(1) = "*.trm file seems not to a valid file! Loading aborted."
             Systemmeldung(2) = "Archivos estado (*.trm)|*.trm|All Files (*.*)|*.*"
@@ -1123,8 +1123,8 @@ Public Class Radionics
             Systemmeldung(17) = "Formulario analysis del Esquela de Radionic Association no es presente"
             If Sanjeevini_on = True Then
                 AutoloadTreatmentsFromSheetsToolStripMenuItem.Text = "cargar programmas del hojas de trabajo a VRI ahora"
-                ToolStripMenuItem2.Text = "Guardar programmas del hojas a USB"
-                ToolStripMenuItem1.Text = "Cargar programmas del hojas a USB"
+                SaveTreatmentsFromSheetsToUSBToolStripMenuItem.Text = "Guardar programmas del hojas a USB"
+                LoadTreatmentsFromUSBToolStripMenuItem.Text = "Cargar programmas del hojas a USB"
                 MarkAllTreatmentsInSheetsAsDoneToolStripMenuItem.Text = "señalar todas las programmas in los hojas estar realisidad solamente"
             End If
         End If
@@ -1140,7 +1140,7 @@ Public Class Radionics
             EditTreatmentFileToolStripMenuItem1.Text = "Éditer Treatment Fichier"
             LoadTreatmentFileToolStripMenuItem1.Text = "Ouvrir Treatment Fichier"
             ResetInstrumentToolStripMenuItem1.Text = "Réinitialise Instrument"
-            ToolStripMenuItem8.Text = "Enregistrer Treatment Fichier par USB"
+            SaveTreatmentTableOnUSBToolStripMenuItem.Text = "Enregistrer Treatment Fichier par USB"
             UnmarkAllTreatmentsInSheetsToolStripMenuItem.Text = "désélectionner tous les traitements dans la feuille d'analyse"
             ExitToolStripMenuItem1.Text = "Quitter"
             ViewMenu.Text = "Affichage"
@@ -1151,7 +1151,7 @@ Public Class Radionics
             AnalysisChartToolStripMenuItem.Text = "Feuille d'Analyse"
             DowsingChartToolStripMenuItem.Text = "Pendule Diagramme"
             ManageWellsToolStripMenuItem.Text = "Administrer Panneaus"
-            AboutToolStripMenuItem2.Text = "à propos"
+            AboutToolStripMenuItem.Text = "à propos"
             OptionMenuItem.Text = "Outils"
             Systemmeldung(1) = "*.trm fichier no lisible!Chargement cassée!"
             Systemmeldung(2) = "Fichier d'Transmission (*.trm)|*.trm|All Files (*.*)|*.*"
@@ -1172,8 +1172,8 @@ Public Class Radionics
             Systemmeldung(17) = "Feuille d'Analyse de School of Radionic Association ne pas disponible"
             If Sanjeevini_on = True Then
                 AutoloadTreatmentsFromSheetsToolStripMenuItem.Text = "Charge Transmissions de Feuille d'Analyse dans VRI"
-                ToolStripMenuItem2.Text = "Enregistrer Transmissions de Feuille d'Analyse dans USB"
-                ToolStripMenuItem1.Text = "Charger Transmissions par USB"
+                SaveTreatmentsFromSheetsToUSBToolStripMenuItem.Text = "Enregistrer Transmissions de Feuille d'Analyse dans USB"
+                LoadTreatmentsFromUSBToolStripMenuItem.Text = "Charger Transmissions par USB"
                 MarkAllTreatmentsInSheetsAsDoneToolStripMenuItem.Text = "marquer tout de Transmissions en el feuilles a terminée sans transfer à VRI"
             End If
         End If
@@ -1191,7 +1191,7 @@ Public Class Radionics
             EditTreatmentFileToolStripMenuItem1.Text = "Modifica File di Trattamento"
             LoadTreatmentFileToolStripMenuItem1.Text = "Apri File di Trattamento"
             ResetInstrumentToolStripMenuItem1.Text = "Reset Strumento"
-            ToolStripMenuItem8.Text = "Salva File di Trattamento da USB"
+            SaveTreatmentTableOnUSBToolStripMenuItem.Text = "Salva File di Trattamento da USB"
             UnmarkAllTreatmentsInSheetsToolStripMenuItem.Text = "deselezionare tutti i trattamenti in lamiera di analisi"
             ExitToolStripMenuItem1.Text = "Esci"
             ViewMenu.Text = "Visualizza"
@@ -1202,8 +1202,8 @@ Public Class Radionics
             AnalysisChartToolStripMenuItem.Text = "Analisi Grafica"
             DowsingChartToolStripMenuItem.Text = "Grafica Rabdomanzia"
             ManageWellsToolStripMenuItem.Text = "Gestire Piattos"
-            AboutToolStripMenuItem1.Text = "Look for Updates"
-            AboutToolStripMenuItem2.Text = "Informazioni su VRI"
+            LookForUpdatesToolStripMenuItem.Text = "Look for Updates"
+            AboutToolStripMenuItem.Text = "Informazioni su VRI"
             OptionMenuItem.Text = "Opzioni"
             Systemmeldung(1) = "*.trm file non sembra un file valido! Caricamento in corso interrotta."
             Systemmeldung(2) = "Treatments Files (*.trm)|*.trm|All Files (*.*)|*.*"
@@ -1225,8 +1225,8 @@ Public Class Radionics
 
             If Sanjeevini_on = True Then
                 AutoloadTreatmentsFromSheetsToolStripMenuItem.Text = "Trattamenti di carico-Sheets dal trattamento in VRI ora"
-                ToolStripMenuItem2.Text = "Trattamenti Salva da fogli a USB"
-                ToolStripMenuItem1.Text = "Trattamenti Carica da USB"
+                SaveTreatmentsFromSheetsToUSBToolStripMenuItem.Text = "Trattamenti Salva da fogli a USB"
+                LoadTreatmentsFromUSBToolStripMenuItem.Text = "Trattamenti Carica da USB"
                 MarkAllTreatmentsInSheetsAsDoneToolStripMenuItem.Text = "Caricare tutti i trattamenti in fogli come fatto solo senza ingresso in VRI"
             End If
         End If

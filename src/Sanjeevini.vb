@@ -143,7 +143,7 @@ Public Partial Class Sanjeevini
             ' The file name is the upper-cased code, e.g. "ds5" loads Sanjeevinipfad & "DS5.jpg".
             PictureBox1.ImageLocation = Sanjeevinipfad & UCase(Sanpic) & ".jpg"      ' Setting ImageLocation-Path of a Sanjeevini-Graphic
             Santimer.Enabled = True                                                  ' Starten of the integrated Timer
-            ' DoEvents keeps messages flowing so Santimer.Tick can fire. Only santimer_click ends
+            ' DoEvents keeps messages flowing so Santimer.Tick can fire. Only santimer_tick ends
             ' this wait.
             While Santimer.Enabled                                                   ' and wait until reaching the defined number of ticks
                 Application.DoEvents()
@@ -161,7 +161,7 @@ Public Partial Class Sanjeevini
     ''' 150 ticks make one card. The designer leaves the timer at the default 100 ms Interval, so a
     ''' card lasts about 15 seconds.
     ''' </summary>
-    Sub santimer_click() Handles Santimer.Tick
+    Sub santimer_tick() Handles Santimer.Tick
         santick = santick + 1
         SendKeys.Send("{SCROLLLOCK}")
 

@@ -55,7 +55,7 @@ Public Class HelpMenuTests
     <Fact>
     Public Sub About_shows_the_assembly_s_title_version_and_product()
         Ui(Sub()
-               Forms.Radionics.AboutToolStripMenuItem2.PerformClick()
+               Forms.Radionics.AboutToolStripMenuItem.PerformClick()
                Dim about As About = Forms.About
                Assert.Equal("Info The Virtual Radionic Instrument", about.Text)
                Assert.Equal("Version 1.0.0.0", about.LabelVersion.Text)

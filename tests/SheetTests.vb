@@ -78,13 +78,13 @@ Public Class SheetTests
                Dim usb As String = Directory.CreateDirectory(Path.Combine(Home, "stick")).FullName
                ' A cancelled folder choice writes nothing and leaves the rows unmarked.
                Answer(DialogResult.Cancel)
-               Forms.Radionics.ToolStripMenuItem2.PerformClick()
+               Forms.Radionics.SaveTreatmentsFromSheetsToUSBToolStripMenuItem.PerformClick()
                Assert.False(IO.File.Exists(Path.Combine(usb, "VRI.out")))
                Answer(usb)
-               Forms.Radionics.ToolStripMenuItem2.PerformClick()
+               Forms.Radionics.SaveTreatmentsFromSheetsToUSBToolStripMenuItem.PerformClick()
                Rows(Row("5", "Old", "555"))
                Answer(Path.Combine(usb, "VRI.out"), DialogResult.OK)
-               Forms.Radionics.ToolStripMenuItem1.PerformClick()
+               Forms.Radionics.LoadTreatmentsFromUSBToolStripMenuItem.PerformClick()
                Assert.Equal("555 111 222", Rates())
                Assert.Equal("Ben", Treatments(3, 14))
            End Sub)

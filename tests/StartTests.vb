@@ -23,7 +23,7 @@ Public Class StartTests
                GetType(Radionics).GetMethod("Radionics_Load", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(main, {main, EventArgs.Empty})
                Assert.Equal("Programm", main.Programmenu.Text)
                Assert.Equal("Start Programm", Systemmeldung(11))
-               Assert.Equal("Lade Balancierungen aus USB-Transfer", main.ToolStripMenuItem1.Text)
+               Assert.Equal("Lade Balancierungen aus USB-Transfer", main.LoadTreatmentsFromUSBToolStripMenuItem.Text)
                Assert.Equal(New Date(2026, 3, 1, 9, 0, 0), Settings.FirstRun)
                Settings.Language = "english"
                language = "english"
