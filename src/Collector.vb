@@ -15,14 +15,13 @@ Public Class Collector
             ' returns Nothing.
             Return Directory.GetDirectories(path, searchPattern, searchOption)
         Catch
-            Dim MsgResult
             Dim Messagetext1 As String
             If language = "english" Then Messagetext1 = "not sufficient user rights to access all folders in chosen path!"
             If language = "deutsch" Then Messagetext1 = "Keine ausreichenden Zugriffsrechte auf alle Verzeichnisse für diesem Pfad!"
             If language = "espanol" Then Messagetext1 = "derechos de usuario no son suficiente para acceder a todas las catálogos!"
             If language = "italian" Then Messagetext1 = "non diritti utente sufficienti per accedere a tutte le cartelle nel percorso scelto!"
             If language = "french" Then Messagetext1 = "pas des droits d'utilisateur suffisants pour accéder à tous les dossiers dans le chemin choisi!"
-            MsgResult = MsgBox(Messagetext1, MsgBoxStyle.Critical, "Error")
+            MsgBox(Messagetext1, MsgBoxStyle.Critical, "Error")
         End Try
 
 

@@ -235,7 +235,7 @@ Public Class Devicepattern
         If Delawarr.RadioButton2.Checked = False Then Exit Sub
         Dim RadRate_Suffix As Integer
         Delawarr.TextBox1.Text = Replace(Delawarr.TextBox1.Text, "X", "D")
-        Dim s As String = (Delawarr.TextBox1.Text)
+        Dim s As String = Delawarr.TextBox1.Text
         Dim RadRates() As String
         Dim RadRate1 As String = Nothing
         Dim RadRate2 As String = Nothing
@@ -246,8 +246,8 @@ Public Class Devicepattern
 
             If InStr(s, "-") > 0 Then
                 RadRates = Split(s, "-")
-                RadRate1 = (RadRates(0))
-                RadRate2 = (RadRates(1))
+                RadRate1 = RadRates(0)
+                RadRate2 = RadRates(1)
             Else
                 ' If the text has only an en dash and no hyphen, neither rate is set at this
                 ' point.

@@ -49,12 +49,11 @@ Public Class Radionics
             ' Read into a table of its own, so that a file that is not a status file leaves the
             ' current table as it is.
             Dim loaded(10000, 15) As String
-            Dim erg
             Try
                 FileGetObject(1, loaded)
                 Treatments = loaded
             Catch
-                erg = MsgBox(Systemmeldung(1), , "Error")
+                MsgBox(Systemmeldung(1), , "Error")
             End Try
             FileClose(1)
         End If
@@ -75,12 +74,11 @@ Public Class Radionics
             Dateiname = OpenFileDialog1.FileName
             ' The extension check is case-sensitive, as in the CSV save.
             If Mid(Dateiname, Len(Dateiname) - 3, 4) <> ".trm" Then Dateiname = Dateiname + ".trm"
-            Dim erg
             Try
                 FileOpen(1, Dateiname, OpenMode.Binary)
                 FilePutObject(1, Treatments)
             Catch
-                erg = MsgBox(Systemmeldung(3), , "Error")
+                MsgBox(Systemmeldung(3), , "Error")
             End Try
             FileClose(1)
         End If
@@ -91,7 +89,6 @@ Public Class Radionics
     ''' Saves the table as Autosave.trm in the picture folder on shutdown.
     ''' </summary>
     Public Sub Autosave()
-        Dim erg
 
         Try
             Dim Dateiname As String
@@ -106,7 +103,7 @@ Public Class Radionics
             FilePutObject(1, Treatments)
 
         Catch
-            erg = MsgBox("Autosave failed !", MsgBoxStyle.Exclamation, "Error")
+            MsgBox("Autosave failed !", MsgBoxStyle.Exclamation, "Error")
         End Try
         FileClose(1)
     End Sub
@@ -400,7 +397,7 @@ Public Class Radionics
                 ' If the association sheet cannot be opened, the setting is switched off, so the
                 ' next click falls back to the language sheets.
                 My.Settings.Studentanalysis = False
-                Dim end_ = MsgBox(Systemmeldung(17), MsgBoxStyle.Exclamation, "Info")
+                MsgBox(Systemmeldung(17), MsgBoxStyle.Exclamation, "Info")
             End Try
         End If
     End Sub
@@ -440,7 +437,6 @@ Public Class Radionics
         ' Mid takes the last four characters, and the test is case-sensitive, so "plan.CSV" is
         ' saved as "plan.CSV.csv".
         If Mid(Dateiname, Len(Dateiname) - 3, 4) <> ".csv" Then Dateiname = Dateiname + ".csv"
-        Dim erg
         Try
             Dim i As Integer
             FileOpen(1, Dateiname, OpenMode.Output)
@@ -465,7 +461,7 @@ Public Class Radionics
                 Print(1, vbLf)
             Next
         Catch
-            erg = MsgBox(Systemmeldung(5), , "Error")
+            MsgBox(Systemmeldung(5), , "Error")
         End Try
         FileClose(1)
     End Sub
@@ -479,7 +475,6 @@ Public Class Radionics
         Dim Komma As String
         Dim i, j As Integer
         Dim OpenFileDialog1 As OpenFileDialog
-        Dim erg
         Dim astr() As String
         Dim stringa As String
         Try
@@ -546,7 +541,7 @@ Public Class Radionics
         Catch
             ' The no-argument form closes every open file number, not just 1.
             FileClose()
-            erg = MsgBox(Systemmeldung(7), MsgBoxStyle.Exclamation, "Error")
+            MsgBox(Systemmeldung(7), MsgBoxStyle.Exclamation, "Error")
         End Try
 
     End Sub
@@ -572,10 +567,7 @@ Public Class Radionics
     End Sub
 
     Private Sub ResetInstrumentToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResetInstrumentToolStripMenuItem1.Click
-        Dim ergebnis
-        ergebnis = MsgBox(Systemmeldung(9), vbCritical Or vbQuestion Or vbYesNo, "Reset")
-        ' 6 is the Yes result of the message box.
-        If ergebnis = 6 Then
+        If MsgBox(Systemmeldung(9), vbCritical Or vbQuestion Or vbYesNo, "Reset") = MsgBoxResult.Yes Then
             restarting = True
             Application.Restart()
         End If
@@ -594,14 +586,14 @@ Public Class Radionics
     End Sub
 
     ''' <summary>
-    ''' Confirms and exits. 1 is the OK result. Settings are saved before the autosave, and End then
+    ''' Confirms and exits. Settings are saved before the autosave, and End then
     ''' stops the process at once, so no closing code on other forms runs after it. A restart asks
     ''' nothing and leaves the ending to Application.Restart. Returns False on Cancel.
     ''' </summary>
     Function shutdown_routine() As Boolean
-        Dim ergebnis As Integer = 1
+        Dim ergebnis As MsgBoxResult = MsgBoxResult.Ok
         If Not restarting Then ergebnis = MsgBox(Systemmeldung(10), vbOKCancel Or vbQuestion Or vbCritical, "Shut down")
-        If ergebnis = 1 Then
+        If ergebnis = MsgBoxResult.Ok Then
             My.Settings.treatmentscounter = treatmentscounter
             My.Settings.Language = language
             My.Settings.Windowsize = Me.WindowState
@@ -609,7 +601,7 @@ Public Class Radionics
             Autosave()
             If Not restarting Then End
         End If
-        Return ergebnis = 1
+        Return ergebnis = MsgBoxResult.Ok
     End Function
 
     Private Sub OptionMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OptionMenuItem.Click
@@ -762,7 +754,6 @@ Public Class Radionics
         ' The incoming rows are limited to indices 0 to 1000. A larger file throws, and the loop
         ' below treats that as overflow.
         Dim Treatsin(1000, 15) As Object
-        Dim erg As Integer
         Dim run As Boolean
         Dim i, j As Integer
 
@@ -777,7 +768,7 @@ Public Class Radionics
             Try
                 FileGetObject(1, Treatsin)
             Catch
-                erg = MsgBox(Systemmeldung(1), MsgBoxStyle.Critical, "Error")
+                MsgBox(Systemmeldung(1), MsgBoxStyle.Critical, "Error")
                 FileClose(1)
                 Exit Sub
             End Try
@@ -804,9 +795,9 @@ Public Class Radionics
         Try
             ' Copying stops at the first incoming row with an empty column 2 or column 14.
             Do While Treatsin(j, 2) <> "" And Treatsin(j, 14) <> ""
-                ' erg is reused here as the column index, 0 to 15. All sixteen columns are copied.
-                For erg = 0 To 15
-                    Treatments(i, erg) = Treatsin(j, erg)
+                ' All sixteen columns are copied.
+                For col As Integer = 0 To 15
+                    Treatments(i, col) = Treatsin(j, col)
                 Next
                 j = j + 1
                 i = i + 1
@@ -814,9 +805,9 @@ Public Class Radionics
         Catch
             ' Raised by either array running past its bounds. Rows copied before the overflow stay
             ' in the table.
-            erg = MsgBox("more than 1000 Broadcasts ! Storage exhausted !", MsgBoxStyle.Exclamation, "Overflow")
+            MsgBox("more than 1000 Broadcasts ! Storage exhausted !", MsgBoxStyle.Exclamation, "Overflow")
         End Try
-        erg = MsgBox(Systemmeldung(16), MsgBoxStyle.Information, "Input")
+        MsgBox(Systemmeldung(16), MsgBoxStyle.Information, "Input")
         Delawarr.Controltimer.Enabled = run
     End Sub
 
