@@ -35,12 +35,12 @@ Partial Class Delawarr
         Me.Dial10 = New System.Windows.Forms.PictureBox()
         Me.Dial11 = New System.Windows.Forms.PictureBox()
         Me.Dial12 = New System.Windows.Forms.PictureBox()
-        Me.TextBox1 = New System.Windows.Forms.TextBox()
+        Me.Ratefield = New System.Windows.Forms.TextBox()
         Me.Basebox = New System.Windows.Forms.GroupBox()
-        Me.RadioButton1 = New System.Windows.Forms.RadioButton()
-        Me.RadioButton2 = New System.Windows.Forms.RadioButton()
-        Me.RadioButton3 = New System.Windows.Forms.RadioButton()
-        Me.RadioButton4 = New System.Windows.Forms.RadioButton()
+        Me.Base44button = New System.Windows.Forms.RadioButton()
+        Me.Base10button = New System.Windows.Forms.RadioButton()
+        Me.Base12button = New System.Windows.Forms.RadioButton()
+        Me.Base336button = New System.Windows.Forms.RadioButton()
         Me.Colourbox = New System.Windows.Forms.GroupBox()
         Me.whitecolour = New System.Windows.Forms.RadioButton()
         Me.yellowcolour = New System.Windows.Forms.RadioButton()
@@ -57,7 +57,7 @@ Partial Class Delawarr
         Me.Potentizer_LED = New System.Windows.Forms.PictureBox()
         Me.Potentizer_lockbox = New System.Windows.Forms.PictureBox()
         Me.Areabutton = New System.Windows.Forms.CheckBox()
-        Me.Button10 = New System.Windows.Forms.Button()
+        Me.Programbutton = New System.Windows.Forms.Button()
         Me.Dummy = New System.Windows.Forms.PictureBox()
         Me.area1 = New System.Windows.Forms.PictureBox()
         Me.area2 = New System.Windows.Forms.PictureBox()
@@ -224,12 +224,12 @@ Partial Class Delawarr
         Me.Dial12.TabStop = False
         Me.Dial12.Name = "Dial12"
         '
-        'TextBox1
+        'Ratefield
         '
-        Me.TextBox1.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.TextBox1.Location = New System.Drawing.Point(20, 195)
-        Me.TextBox1.Size = New System.Drawing.Size(245, 26)
-        Me.TextBox1.Name = "TextBox1"
+        Me.Ratefield.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Ratefield.Location = New System.Drawing.Point(20, 195)
+        Me.Ratefield.Size = New System.Drawing.Size(245, 26)
+        Me.Ratefield.Name = "Ratefield"
         '
         'Basebox
         '
@@ -241,34 +241,34 @@ Partial Class Delawarr
         Me.Basebox.Text = "Base"
         Me.Basebox.Name = "Basebox"
         '
-        'RadioButton1
+        'Base44button
         '
-        Me.RadioButton1.Location = New System.Drawing.Point(12, 20)
-        Me.RadioButton1.Size = New System.Drawing.Size(200, 22)
-        Me.RadioButton1.Text = "Base 44"
-        Me.RadioButton1.Name = "RadioButton1"
+        Me.Base44button.Location = New System.Drawing.Point(12, 20)
+        Me.Base44button.Size = New System.Drawing.Size(200, 22)
+        Me.Base44button.Text = "Base 44"
+        Me.Base44button.Name = "Base44button"
         '
-        'RadioButton2
+        'Base10button
         '
-        Me.RadioButton2.Location = New System.Drawing.Point(12, 45)
-        Me.RadioButton2.Size = New System.Drawing.Size(200, 22)
-        Me.RadioButton2.Text = "Base 10"
-        Me.RadioButton2.Checked = True
-        Me.RadioButton2.Name = "RadioButton2"
+        Me.Base10button.Location = New System.Drawing.Point(12, 45)
+        Me.Base10button.Size = New System.Drawing.Size(200, 22)
+        Me.Base10button.Text = "Base 10"
+        Me.Base10button.Checked = True
+        Me.Base10button.Name = "Base10button"
         '
-        'RadioButton3
+        'Base12button
         '
-        Me.RadioButton3.Location = New System.Drawing.Point(12, 70)
-        Me.RadioButton3.Size = New System.Drawing.Size(200, 22)
-        Me.RadioButton3.Text = "Base 12"
-        Me.RadioButton3.Name = "RadioButton3"
+        Me.Base12button.Location = New System.Drawing.Point(12, 70)
+        Me.Base12button.Size = New System.Drawing.Size(200, 22)
+        Me.Base12button.Text = "Base 12"
+        Me.Base12button.Name = "Base12button"
         '
-        'RadioButton4
+        'Base336button
         '
-        Me.RadioButton4.Location = New System.Drawing.Point(12, 95)
-        Me.RadioButton4.Size = New System.Drawing.Size(200, 22)
-        Me.RadioButton4.Text = "Base 336"
-        Me.RadioButton4.Name = "RadioButton4"
+        Me.Base336button.Location = New System.Drawing.Point(12, 95)
+        Me.Base336button.Size = New System.Drawing.Size(200, 22)
+        Me.Base336button.Text = "Base 336"
+        Me.Base336button.Name = "Base336button"
         '
         'Colourbox
         '
@@ -395,14 +395,14 @@ Partial Class Delawarr
         Me.Areabutton.Text = "Area"
         Me.Areabutton.Name = "Areabutton"
         '
-        'Button10
+        'Programbutton
         '
-        Me.Button10.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button10.Location = New System.Drawing.Point(275, 400)
-        Me.Button10.Size = New System.Drawing.Size(245, 50)
-        Me.Button10.BackColor = System.Drawing.SystemColors.Control
-        Me.Button10.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.Button10.Name = "Button10"
+        Me.Programbutton.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Programbutton.Location = New System.Drawing.Point(275, 400)
+        Me.Programbutton.Size = New System.Drawing.Size(245, 50)
+        Me.Programbutton.BackColor = System.Drawing.SystemColors.Control
+        Me.Programbutton.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Programbutton.Name = "Programbutton"
         '
         'Dummy
         '
@@ -690,10 +690,10 @@ Partial Class Delawarr
         Me.wellname9.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         Me.wellname9.Visible = False
         Me.wellname9.Name = "wellname9"
-        Me.Basebox.Controls.Add(Me.RadioButton1)
-        Me.Basebox.Controls.Add(Me.RadioButton2)
-        Me.Basebox.Controls.Add(Me.RadioButton3)
-        Me.Basebox.Controls.Add(Me.RadioButton4)
+        Me.Basebox.Controls.Add(Me.Base44button)
+        Me.Basebox.Controls.Add(Me.Base10button)
+        Me.Basebox.Controls.Add(Me.Base12button)
+        Me.Basebox.Controls.Add(Me.Base336button)
         Me.Colourbox.Controls.Add(Me.whitecolour)
         Me.Colourbox.Controls.Add(Me.yellowcolour)
         Me.Colourbox.Controls.Add(Me.cyancolour)
@@ -747,12 +747,12 @@ Partial Class Delawarr
         Me.Controls.Add(Me.area2)
         Me.Controls.Add(Me.area1)
         Me.Controls.Add(Me.Dummy)
-        Me.Controls.Add(Me.Button10)
+        Me.Controls.Add(Me.Programbutton)
         Me.Controls.Add(Me.Areabutton)
         Me.Controls.Add(Me.Potentizerbox)
         Me.Controls.Add(Me.Colourbox)
         Me.Controls.Add(Me.Basebox)
-        Me.Controls.Add(Me.TextBox1)
+        Me.Controls.Add(Me.Ratefield)
         Me.Controls.Add(Me.Dial12)
         Me.Controls.Add(Me.Dial11)
         Me.Controls.Add(Me.Dial10)
@@ -823,12 +823,12 @@ Partial Class Delawarr
     Friend WithEvents Dial10 As System.Windows.Forms.PictureBox
     Friend WithEvents Dial11 As System.Windows.Forms.PictureBox
     Friend WithEvents Dial12 As System.Windows.Forms.PictureBox
-    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents Ratefield As System.Windows.Forms.TextBox
     Friend WithEvents Basebox As System.Windows.Forms.GroupBox
-    Friend WithEvents RadioButton1 As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioButton2 As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioButton3 As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioButton4 As System.Windows.Forms.RadioButton
+    Friend WithEvents Base44button As System.Windows.Forms.RadioButton
+    Friend WithEvents Base10button As System.Windows.Forms.RadioButton
+    Friend WithEvents Base12button As System.Windows.Forms.RadioButton
+    Friend WithEvents Base336button As System.Windows.Forms.RadioButton
     Friend WithEvents Colourbox As System.Windows.Forms.GroupBox
     Friend WithEvents whitecolour As System.Windows.Forms.RadioButton
     Friend WithEvents yellowcolour As System.Windows.Forms.RadioButton
@@ -845,7 +845,7 @@ Partial Class Delawarr
     Friend WithEvents Potentizer_LED As System.Windows.Forms.PictureBox
     Friend WithEvents Potentizer_lockbox As System.Windows.Forms.PictureBox
     Friend WithEvents Areabutton As System.Windows.Forms.CheckBox
-    Friend WithEvents Button10 As System.Windows.Forms.Button
+    Friend WithEvents Programbutton As System.Windows.Forms.Button
     Friend WithEvents Dummy As System.Windows.Forms.PictureBox
     Friend WithEvents area1 As System.Windows.Forms.PictureBox
     Friend WithEvents area2 As System.Windows.Forms.PictureBox

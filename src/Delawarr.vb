@@ -78,11 +78,11 @@ Public Class Delawarr
     Private Sub Set_RadRate(ByVal base As Integer, ByVal knob As String)
         Dim values As New List(Of String)
         If base = 10 Then
-            For Each c As Char In TextBox1.Text
+            For Each c As Char In Ratefield.Text
                 If Char.IsDigit(c) Then values.Add(c)
             Next
         Else
-            For Each number As System.Text.RegularExpressions.Match In System.Text.RegularExpressions.Regex.Matches(TextBox1.Text, "[0-9]+")
+            For Each number As System.Text.RegularExpressions.Match In System.Text.RegularExpressions.Regex.Matches(Ratefield.Text, "[0-9]+")
                 values.Add(CStr(Val(number.Value)))
             Next
         End If
@@ -117,7 +117,7 @@ Public Class Delawarr
     ''' Program mode from level 1 (+ Program-Mode), the potentizer from level 3 (+ Potentizer).
     ''' </summary>
     Public Sub set_complexity()
-        Button10.Visible = complexity >= 1
+        Programbutton.Visible = complexity >= 1
         Potentizerbox.Visible = complexity >= 3
     End Sub
 
@@ -165,7 +165,7 @@ Public Class Delawarr
         For c As Integer = 0 To 7
             colourbutton(c).Text = colournames(c)(lang)
         Next
-        If program_running Then Button10.Text = Systemmeldung(12) Else Button10.Text = Systemmeldung(11)
+        If program_running Then Programbutton.Text = Systemmeldung(12) Else Programbutton.Text = Systemmeldung(11)
     End Sub
 
     ''' <summary>
@@ -191,13 +191,13 @@ Public Class Delawarr
     End Sub
 
     '-----------------------Program mode: the treatment table runs by itself-----------------------
-    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
+    Private Sub Programbutton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Programbutton.Click
         program_running = Not program_running
         If program_running Then
-            Button10.Text = Systemmeldung(12)
+            Programbutton.Text = Systemmeldung(12)
             Controltimer.Interval = 1000
         Else
-            Button10.Text = Systemmeldung(11)
+            Programbutton.Text = Systemmeldung(11)
         End If
         Controltimer.Enabled = program_running
     End Sub
@@ -216,7 +216,7 @@ Public Class Delawarr
             End If
             row = row + 1
         Loop
-        If Button10.Text = Systemmeldung(12) Then Controltimer.Enabled = True
+        If Programbutton.Text = Systemmeldung(12) Then Controltimer.Enabled = True
     End Sub
 
     ''' <summary>
@@ -250,23 +250,23 @@ Public Class Delawarr
             Case Else
                 Dim wellnumber As Integer = CInt(Val(Treatments(row, 15)))
                 Select Case Treatments(row, 9)
-                    Case "44" : RadioButton1.Checked = True
-                    Case "12" : RadioButton3.Checked = True
-                    Case "336" : RadioButton4.Checked = True
-                    Case Else : RadioButton2.Checked = True
+                    Case "44" : Base44button.Checked = True
+                    Case "12" : Base12button.Checked = True
+                    Case "336" : Base336button.Checked = True
+                    Case Else : Base10button.Checked = True
                 End Select
                 whitecolour.Checked = True
                 For c As Integer = 0 To 7
                     If Array.IndexOf(colournames(c), colour) >= 0 Then colourbutton(c).Checked = True
                 Next
-                TextBox1.Text = rate
+                Ratefield.Text = rate
                 ' A rate with a potency sets the dials in loadwell's homoeopathic path; setting them
                 ' twice without a pause throws under Mono, whose dials still load the first images.
                 If InStr(Replace(rate, "X", "D"), "D") = 0 Then
-                    If RadioButton1.Checked Then Set_RadRate_Base44()
-                    If RadioButton2.Checked Then Set_RadRate_Base10()
-                    If RadioButton3.Checked Then Set_RadRate_Base12()
-                    If RadioButton4.Checked Then Set_RadRate_Base336()
+                    If Base44button.Checked Then Set_RadRate_Base44()
+                    If Base10button.Checked Then Set_RadRate_Base10()
+                    If Base12button.Checked Then Set_RadRate_Base12()
+                    If Base336button.Checked Then Set_RadRate_Base336()
                 End If
                 Delawarr_well(wellnumber).Text = name
                 Delawarr_well(wellnumber).Visible = True

@@ -178,8 +178,8 @@ Public Class Devicepattern
 
         ' "X" and "D" potency notation are treated alike from here on. A rate with either one
         ' takes the homoeopathic path.
-        Delawarr.TextBox1.Text = Replace(Delawarr.TextBox1.Text, "X", "D")
-        If InStr(Delawarr.TextBox1.Text, "D") > 0 Then
+        Delawarr.Ratefield.Text = Replace(Delawarr.Ratefield.Text, "X", "D")
+        If InStr(Delawarr.Ratefield.Text, "D") > 0 Then
             load_well_homoeopathic(i)
             Exit Sub
         End If
@@ -219,23 +219,23 @@ Public Class Devicepattern
         wellloaded(i) = 0                 '--- Bedeutung--Timer is ticking  
 
 
-        ' Run time in seconds once the 10-second load phase is over. RadioButton1 gives 132; the
+        ' Run time in seconds once the 10-second load phase is over. Base 44 gives 132; the
         ' others give 300.
-        If Delawarr.RadioButton2.Checked = True Then laufzeit(i) = 300 '5 Minuten
-        If Delawarr.RadioButton1.Checked = True Then laufzeit(i) = 132 ' Laufzeit Programm = 132 sec
-        If Delawarr.RadioButton3.Checked = True Then laufzeit(i) = 300
-        If Delawarr.RadioButton4.Checked = True Then laufzeit(i) = 300
+        If Delawarr.Base10button.Checked = True Then laufzeit(i) = 300 '5 Minuten
+        If Delawarr.Base44button.Checked = True Then laufzeit(i) = 132 ' Laufzeit Programm = 132 sec
+        If Delawarr.Base12button.Checked = True Then laufzeit(i) = 300
+        If Delawarr.Base336button.Checked = True Then laufzeit(i) = 300
         ' This must stay last so that it overrides the run time chosen above.
         If nonerasewell = True Then laufzeit(i) = 1
 
     End Sub
     Public Sub load_well_homoeopathic(ByVal i As Integer)
-        ' A potency entry is handled only when RadioButton2 is checked. Otherwise the well is not
+        ' A potency entry is handled only when Base 10 is checked. Otherwise the well is not
         ' loaded at all.
-        If Delawarr.RadioButton2.Checked = False Then Exit Sub
+        If Delawarr.Base10button.Checked = False Then Exit Sub
         Dim RadRate_Suffix As Integer
-        Delawarr.TextBox1.Text = Replace(Delawarr.TextBox1.Text, "X", "D")
-        Dim s As String = Delawarr.TextBox1.Text
+        Delawarr.Ratefield.Text = Replace(Delawarr.Ratefield.Text, "X", "D")
+        Dim s As String = Delawarr.Ratefield.Text
         Dim RadRates() As String
         Dim RadRate1 As String = Nothing
         Dim RadRate2 As String = Nothing
@@ -270,7 +270,7 @@ Public Class Devicepattern
         ' Only the first rate is stripped of its "D" part. A second rate that carries its own
         ' potency, as in "123D6-456D3", is refused here.
         If InStr(RadRate1, "D") > 0 Or InStr(RadRate2, "D") > 0 Then Exit Sub
-        Delawarr.TextBox1.Text = RadRate1
+        Delawarr.Ratefield.Text = RadRate1
         Delawarr.Set_RadRate_Base10()
         Delawarr.Potentizer_on.Checked = True
         Delawarr.Potency.Value = RadRate_Suffix
@@ -290,12 +290,12 @@ Public Class Devicepattern
 
         ' The second rate loads with nonerasewell False, so it is erased after its normal run
         ' time. When there is no second rate, only the text field is cleared.
-        Delawarr.TextBox1.Text = RadRate2
-        Delawarr.TextBox1.Refresh()
+        Delawarr.Ratefield.Text = RadRate2
+        Delawarr.Ratefield.Refresh()
         nonerasewell = False
         Delawarr.Set_RadRate_Base10()
         If RadRate2 <> "" Then loadwell(i)
-        Delawarr.TextBox1.Text = ""
+        Delawarr.Ratefield.Text = ""
 
     End Sub
 
@@ -377,12 +377,12 @@ Public Class Devicepattern
 
             If ii(i) > 10 Then                       '---------- nach 10 Sekunden passiert...
                 Devicepattern_wellconnector(i).Visible = False
-                ' RadioButton4 has no reset branch, so its rates stay set.
-                If Delawarr.RadioButton2.Checked = True Then
+                ' Base 336 has no reset branch, so its rates stay set.
+                If Delawarr.Base10button.Checked = True Then
                     Delawarr.reset_RadRates_Base10()
-                ElseIf Delawarr.RadioButton1.Checked = True Then
+                ElseIf Delawarr.Base44button.Checked = True Then
                     Delawarr.reset_RadRates_Base44()
-                ElseIf Delawarr.RadioButton3.Checked = True Then
+                ElseIf Delawarr.Base12button.Checked = True Then
                     Delawarr.reset_RadRates_Base12()
                 End If
 
@@ -406,7 +406,7 @@ Public Class Devicepattern
         If potentizer_lock = False Then Delawarr.Potentizer_off.Checked = True
         well_box(i).Visible = False  '-------- Ramen wird unsichtbar gemacht
         Delawarr.well_patch(i).Visible = False
-        If Delawarr.Button10.Text = Systemmeldung(12) Then Delawarr_well(i).Visible = False 'falls es sich um eine große Delawarr Box handelt
+        If Delawarr.Programbutton.Text = Systemmeldung(12) Then Delawarr_well(i).Visible = False 'falls es sich um eine große Delawarr Box handelt
         Devicepattern_wellconnector(i).Visible = False
         Well_Timer(i).Enabled = False 'Timer abschalten
         Delawarr.welllight(i).ImageLocation = Skinpfad & "lauflicht_green.gif"
@@ -426,9 +426,9 @@ Public Class Devicepattern
 
     '-----------------------Unterstützungsleiste Buttons-----------
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Delawarr.TextBox1.Text = TextBox1.Text
-        ' Any choice other than RadioButton2 sets the rate in base 44.
-        If Delawarr.RadioButton2.Checked = True Then Delawarr.Set_RadRate_Base10() Else Delawarr.Set_RadRate_Base44()
+        Delawarr.Ratefield.Text = TextBox1.Text
+        ' Any choice other than Base 10 sets the rate in base 44.
+        If Delawarr.Base10button.Checked = True Then Delawarr.Set_RadRate_Base10() Else Delawarr.Set_RadRate_Base44()
     End Sub
     '------------------------Set_Wells---------------------------------------------------------------------
 

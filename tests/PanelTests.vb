@@ -9,14 +9,14 @@ Public Class PanelTests
                Assert.Equal(Knobpfad & "D03.gif", Delawarr_dial(3).ImageLocation)
                Assert.Equal(Knobpfad & "D00.gif", Delawarr_dial(5).ImageLocation)
                Assert.Equal(schaltzeichenpfad & "3.gif", Devicepattern_dial(3).ImageLocation)
-               front.RadioButton1.Checked = True
+               front.Base44button.Checked = True
                Pump(300)
                interior.TextBox1.Text = "12-34"
                interior.Button1.PerformClick()
                Assert.Equal({"12", "34", "0"}, RadRate.Skip(1).Take(3))
                Assert.Equal(Knobpfad & "R34.gif", Delawarr_dial(2).ImageLocation)
                Assert.Equal(schaltzeichenpfad & "BP34.gif", Devicepattern_dial(2).ImageLocation)
-               front.RadioButton2.Checked = True
+               front.Base10button.Checked = True
            End Sub)
     End Sub
 
@@ -71,7 +71,7 @@ Public Class PanelTests
                Assert.Equal(schaltzeichenpfad & "Potentizer_1.gif", interior.Potentizer(2).ImageLocation)
                Assert.False(interior.Potentizer(3).Visible)
                Assert.True(interior.well_box(1).Visible)
-               Assert.Equal("", front.TextBox1.Text)
+               Assert.Equal("", front.Ratefield.Text)
                interior.Button15.PerformClick()
                Assert.False(interior.well_box(1).Visible Or front.well_patch(1).Visible)
                Assert.True(interior.Potentizer_Groundplate.Visible And interior.Potentizer_link.Visible And interior.Potentizer(2).Visible)
@@ -107,7 +107,7 @@ Public Class PanelTests
                For level As Integer = 0 To 3
                    complexity = level
                    front.set_complexity()
-                   Assert.Equal(level >= 1, front.Button10.Visible)
+                   Assert.Equal(level >= 1, front.Programbutton.Visible)
                    Assert.Equal(level >= 3, front.Potentizerbox.Visible)
                Next
                complexity = 0

@@ -1,6 +1,6 @@
 Public Class ProgramModeTests
     Private Sub Stop_program(ByVal front As Delawarr)
-        If front.Controltimer.Enabled Then front.Button10.PerformClick()
+        If front.Controltimer.Enabled Then front.Programbutton.PerformClick()
         For w As Integer = 1 To 7
             Forms.Devicepattern.erase_well(w)
         Next
@@ -20,8 +20,8 @@ Public Class ProgramModeTests
                complexity = 1
                front.set_complexity()
                Pump(300)
-               front.Button10.PerformClick()
-               Assert.Equal(Systemmeldung(12), front.Button10.Text)
+               front.Programbutton.PerformClick()
+               Assert.Equal(Systemmeldung(12), front.Programbutton.Text)
                Assert.True(front.Controltimer.Enabled)
                Tick(front.Controltimer)
                Assert.True(interior.Well_Timer(1).Enabled)
@@ -39,13 +39,13 @@ Public Class ProgramModeTests
                Tick(front.Controltimer)
                Assert.Equal("Ben", Delawarr_well(1).Text)
                Assert.Equal("0", Treatments(2, 7))
-               front.Button10.PerformClick()
-               Assert.Equal(Systemmeldung(11), front.Button10.Text)
+               front.Programbutton.PerformClick()
+               Assert.Equal(Systemmeldung(11), front.Programbutton.Text)
                Assert.False(front.Controltimer.Enabled)
                Tick(front.Controltimer)
                Assert.False(front.Controltimer.Enabled)
                Stop_program(front)
-               Assert.False(front.Button10.Visible)
+               Assert.False(front.Programbutton.Visible)
            End Sub)
     End Sub
 
@@ -57,7 +57,7 @@ Public Class ProgramModeTests
                complexity = 1
                front.set_complexity()
                Pump(300)
-               front.Button10.PerformClick()
+               front.Programbutton.PerformClick()
                Dim shown As New List(Of String)
                Dim board As Peggotty = Forms.Peggotty
                Dim watch As Timer = Meanwhile(Sub()
@@ -91,7 +91,7 @@ Public Class ProgramModeTests
                complexity = 1
                front.set_complexity()
                Pump(300)
-               front.Button10.PerformClick()
+               front.Programbutton.PerformClick()
                Dim cards As New List(Of String)
                Dim sheet As Sanjeevini = Forms.Sanjeevini
                Dim watch As Timer = Meanwhile(Sub()
