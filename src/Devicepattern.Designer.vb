@@ -30,14 +30,14 @@ Partial Class Devicepattern
         Me.Timer4 = New System.Windows.Forms.Timer(Me.components)
         Me.Timer5 = New System.Windows.Forms.Timer(Me.components)
         Me.Timer6 = New System.Windows.Forms.Timer(Me.components)
-        Me.Button1 = New System.Windows.Forms.Button
-        Me.Button9 = New System.Windows.Forms.Button
-        Me.Button10 = New System.Windows.Forms.Button
-        Me.Button11 = New System.Windows.Forms.Button
-        Me.Button12 = New System.Windows.Forms.Button
-        Me.Button13 = New System.Windows.Forms.Button
-        Me.Button14 = New System.Windows.Forms.Button
-        Me.Button15 = New System.Windows.Forms.Button
+        Me.SetRadRate = New System.Windows.Forms.Button
+        Me.EraseWell6 = New System.Windows.Forms.Button
+        Me.EraseWell4 = New System.Windows.Forms.Button
+        Me.EraseWell2 = New System.Windows.Forms.Button
+        Me.EraseWell7 = New System.Windows.Forms.Button
+        Me.EraseWell5 = New System.Windows.Forms.Button
+        Me.EraseWell3 = New System.Windows.Forms.Button
+        Me.EraseWell1 = New System.Windows.Forms.Button
         Me.SetWell7 = New System.Windows.Forms.Button
         Me.SetWell6 = New System.Windows.Forms.Button
         Me.SetWell5 = New System.Windows.Forms.Button
@@ -45,7 +45,7 @@ Partial Class Devicepattern
         Me.SetWell3 = New System.Windows.Forms.Button
         Me.SetWell2 = New System.Windows.Forms.Button
         Me.SetWell1 = New System.Windows.Forms.Button
-        Me.TextBox1 = New System.Windows.Forms.TextBox
+        Me.Ratefield = New System.Windows.Forms.TextBox
         Me.wellbox7 = New System.Windows.Forms.PictureBox
         Me.wellbox6 = New System.Windows.Forms.PictureBox
         Me.Wellbox5 = New System.Windows.Forms.PictureBox
@@ -144,100 +144,100 @@ Partial Class Devicepattern
         'Timer6
         '
         '
-        'Button1
+        'SetRadRate
         '
-        Me.Button1.ForeColor = System.Drawing.Color.Black
-        Me.Button1.Location = New System.Drawing.Point(104, 491)
-        Me.Button1.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(109, 33)
-        Me.Button1.TabIndex = 27
-        Me.Button1.Text = "Set RadRate"
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.SetRadRate.ForeColor = System.Drawing.Color.Black
+        Me.SetRadRate.Location = New System.Drawing.Point(104, 491)
+        Me.SetRadRate.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
+        Me.SetRadRate.Name = "SetRadRate"
+        Me.SetRadRate.Size = New System.Drawing.Size(109, 33)
+        Me.SetRadRate.TabIndex = 27
+        Me.SetRadRate.Text = "Set RadRate"
+        Me.SetRadRate.UseVisualStyleBackColor = True
         '
-        'Button9
+        'EraseWell6
         '
-        Me.Button9.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.2!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button9.ForeColor = System.Drawing.Color.Red
-        Me.Button9.Location = New System.Drawing.Point(957, 613)
-        Me.Button9.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
-        Me.Button9.Name = "Button9"
-        Me.Button9.Size = New System.Drawing.Size(24, 25)
-        Me.Button9.TabIndex = 68
-        Me.Button9.Text = "x"
-        Me.Button9.UseVisualStyleBackColor = True
+        Me.EraseWell6.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.2!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.EraseWell6.ForeColor = System.Drawing.Color.Red
+        Me.EraseWell6.Location = New System.Drawing.Point(957, 613)
+        Me.EraseWell6.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
+        Me.EraseWell6.Name = "EraseWell6"
+        Me.EraseWell6.Size = New System.Drawing.Size(24, 25)
+        Me.EraseWell6.TabIndex = 68
+        Me.EraseWell6.Text = "x"
+        Me.EraseWell6.UseVisualStyleBackColor = True
         '
-        'Button10
+        'EraseWell4
         '
-        Me.Button10.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.2!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button10.ForeColor = System.Drawing.Color.Red
-        Me.Button10.Location = New System.Drawing.Point(957, 582)
-        Me.Button10.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
-        Me.Button10.Name = "Button10"
-        Me.Button10.Size = New System.Drawing.Size(24, 25)
-        Me.Button10.TabIndex = 67
-        Me.Button10.Text = "x"
-        Me.Button10.UseVisualStyleBackColor = True
+        Me.EraseWell4.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.2!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.EraseWell4.ForeColor = System.Drawing.Color.Red
+        Me.EraseWell4.Location = New System.Drawing.Point(957, 582)
+        Me.EraseWell4.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
+        Me.EraseWell4.Name = "EraseWell4"
+        Me.EraseWell4.Size = New System.Drawing.Size(24, 25)
+        Me.EraseWell4.TabIndex = 67
+        Me.EraseWell4.Text = "x"
+        Me.EraseWell4.UseVisualStyleBackColor = True
         '
-        'Button11
+        'EraseWell2
         '
-        Me.Button11.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.2!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button11.ForeColor = System.Drawing.Color.Red
-        Me.Button11.Location = New System.Drawing.Point(957, 550)
-        Me.Button11.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
-        Me.Button11.Name = "Button11"
-        Me.Button11.Size = New System.Drawing.Size(24, 25)
-        Me.Button11.TabIndex = 66
-        Me.Button11.Text = "x"
-        Me.Button11.UseVisualStyleBackColor = True
+        Me.EraseWell2.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.2!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.EraseWell2.ForeColor = System.Drawing.Color.Red
+        Me.EraseWell2.Location = New System.Drawing.Point(957, 550)
+        Me.EraseWell2.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
+        Me.EraseWell2.Name = "EraseWell2"
+        Me.EraseWell2.Size = New System.Drawing.Size(24, 25)
+        Me.EraseWell2.TabIndex = 66
+        Me.EraseWell2.Text = "x"
+        Me.EraseWell2.UseVisualStyleBackColor = True
         '
-        'Button12
+        'EraseWell7
         '
-        Me.Button12.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.2!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button12.ForeColor = System.Drawing.Color.Red
-        Me.Button12.Location = New System.Drawing.Point(833, 628)
-        Me.Button12.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
-        Me.Button12.Name = "Button12"
-        Me.Button12.Size = New System.Drawing.Size(24, 25)
-        Me.Button12.TabIndex = 65
-        Me.Button12.Text = "x"
-        Me.Button12.UseVisualStyleBackColor = True
+        Me.EraseWell7.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.2!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.EraseWell7.ForeColor = System.Drawing.Color.Red
+        Me.EraseWell7.Location = New System.Drawing.Point(833, 628)
+        Me.EraseWell7.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
+        Me.EraseWell7.Name = "EraseWell7"
+        Me.EraseWell7.Size = New System.Drawing.Size(24, 25)
+        Me.EraseWell7.TabIndex = 65
+        Me.EraseWell7.Text = "x"
+        Me.EraseWell7.UseVisualStyleBackColor = True
         '
-        'Button13
+        'EraseWell5
         '
-        Me.Button13.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.2!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button13.ForeColor = System.Drawing.Color.Red
-        Me.Button13.Location = New System.Drawing.Point(833, 596)
-        Me.Button13.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
-        Me.Button13.Name = "Button13"
-        Me.Button13.Size = New System.Drawing.Size(24, 25)
-        Me.Button13.TabIndex = 64
-        Me.Button13.Text = "x"
-        Me.Button13.UseVisualStyleBackColor = True
+        Me.EraseWell5.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.2!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.EraseWell5.ForeColor = System.Drawing.Color.Red
+        Me.EraseWell5.Location = New System.Drawing.Point(833, 596)
+        Me.EraseWell5.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
+        Me.EraseWell5.Name = "EraseWell5"
+        Me.EraseWell5.Size = New System.Drawing.Size(24, 25)
+        Me.EraseWell5.TabIndex = 64
+        Me.EraseWell5.Text = "x"
+        Me.EraseWell5.UseVisualStyleBackColor = True
         '
-        'Button14
+        'EraseWell3
         '
-        Me.Button14.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.2!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button14.ForeColor = System.Drawing.Color.Red
-        Me.Button14.Location = New System.Drawing.Point(833, 564)
-        Me.Button14.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
-        Me.Button14.Name = "Button14"
-        Me.Button14.Size = New System.Drawing.Size(24, 25)
-        Me.Button14.TabIndex = 63
-        Me.Button14.Text = "x"
-        Me.Button14.UseVisualStyleBackColor = True
+        Me.EraseWell3.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.2!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.EraseWell3.ForeColor = System.Drawing.Color.Red
+        Me.EraseWell3.Location = New System.Drawing.Point(833, 564)
+        Me.EraseWell3.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
+        Me.EraseWell3.Name = "EraseWell3"
+        Me.EraseWell3.Size = New System.Drawing.Size(24, 25)
+        Me.EraseWell3.TabIndex = 63
+        Me.EraseWell3.Text = "x"
+        Me.EraseWell3.UseVisualStyleBackColor = True
         '
-        'Button15
+        'EraseWell1
         '
-        Me.Button15.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.2!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button15.ForeColor = System.Drawing.Color.Red
-        Me.Button15.Location = New System.Drawing.Point(833, 532)
-        Me.Button15.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
-        Me.Button15.Name = "Button15"
-        Me.Button15.Size = New System.Drawing.Size(24, 25)
-        Me.Button15.TabIndex = 62
-        Me.Button15.Text = "x"
-        Me.Button15.UseVisualStyleBackColor = True
+        Me.EraseWell1.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.2!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.EraseWell1.ForeColor = System.Drawing.Color.Red
+        Me.EraseWell1.Location = New System.Drawing.Point(833, 532)
+        Me.EraseWell1.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
+        Me.EraseWell1.Name = "EraseWell1"
+        Me.EraseWell1.Size = New System.Drawing.Size(24, 25)
+        Me.EraseWell1.TabIndex = 62
+        Me.EraseWell1.Text = "x"
+        Me.EraseWell1.UseVisualStyleBackColor = True
         '
         'SetWell7
         '
@@ -316,13 +316,13 @@ Partial Class Devicepattern
         Me.SetWell1.Text = "Set Well 1"
         Me.SetWell1.UseVisualStyleBackColor = True
         '
-        'TextBox1
+        'Ratefield
         '
-        Me.TextBox1.Location = New System.Drawing.Point(86, 465)
-        Me.TextBox1.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
-        Me.TextBox1.Name = "TextBox1"
-        Me.TextBox1.Size = New System.Drawing.Size(127, 20)
-        Me.TextBox1.TabIndex = 69
+        Me.Ratefield.Location = New System.Drawing.Point(86, 465)
+        Me.Ratefield.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
+        Me.Ratefield.Name = "Ratefield"
+        Me.Ratefield.Size = New System.Drawing.Size(127, 20)
+        Me.Ratefield.TabIndex = 69
         '
         'wellbox7
         '
@@ -769,14 +769,14 @@ Partial Class Devicepattern
         Me.Controls.Add(Me.Potentizer_Groundplate)
         Me.Controls.Add(Me.wellboxarea2)
         Me.Controls.Add(Me.wellboxarea1)
-        Me.Controls.Add(Me.TextBox1)
-        Me.Controls.Add(Me.Button9)
-        Me.Controls.Add(Me.Button10)
-        Me.Controls.Add(Me.Button11)
-        Me.Controls.Add(Me.Button12)
-        Me.Controls.Add(Me.Button13)
-        Me.Controls.Add(Me.Button14)
-        Me.Controls.Add(Me.Button15)
+        Me.Controls.Add(Me.Ratefield)
+        Me.Controls.Add(Me.EraseWell6)
+        Me.Controls.Add(Me.EraseWell4)
+        Me.Controls.Add(Me.EraseWell2)
+        Me.Controls.Add(Me.EraseWell7)
+        Me.Controls.Add(Me.EraseWell5)
+        Me.Controls.Add(Me.EraseWell3)
+        Me.Controls.Add(Me.EraseWell1)
         Me.Controls.Add(Me.SetWell7)
         Me.Controls.Add(Me.SetWell6)
         Me.Controls.Add(Me.SetWell5)
@@ -784,7 +784,7 @@ Partial Class Devicepattern
         Me.Controls.Add(Me.SetWell3)
         Me.Controls.Add(Me.SetWell2)
         Me.Controls.Add(Me.SetWell1)
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.SetRadRate)
         Me.Controls.Add(Me.wellbox7)
         Me.Controls.Add(Me.wellbox6)
         Me.Controls.Add(Me.Wellbox5)
@@ -890,14 +890,14 @@ Partial Class Devicepattern
     Friend WithEvents Wellbox5 As System.Windows.Forms.PictureBox
     Friend WithEvents wellbox6 As System.Windows.Forms.PictureBox
     Friend WithEvents wellbox7 As System.Windows.Forms.PictureBox
-    Friend WithEvents Button1 As System.Windows.Forms.Button
-    Friend WithEvents Button9 As System.Windows.Forms.Button
-    Friend WithEvents Button10 As System.Windows.Forms.Button
-    Friend WithEvents Button11 As System.Windows.Forms.Button
-    Friend WithEvents Button12 As System.Windows.Forms.Button
-    Friend WithEvents Button13 As System.Windows.Forms.Button
-    Friend WithEvents Button14 As System.Windows.Forms.Button
-    Friend WithEvents Button15 As System.Windows.Forms.Button
+    Friend WithEvents SetRadRate As System.Windows.Forms.Button
+    Friend WithEvents EraseWell6 As System.Windows.Forms.Button
+    Friend WithEvents EraseWell4 As System.Windows.Forms.Button
+    Friend WithEvents EraseWell2 As System.Windows.Forms.Button
+    Friend WithEvents EraseWell7 As System.Windows.Forms.Button
+    Friend WithEvents EraseWell5 As System.Windows.Forms.Button
+    Friend WithEvents EraseWell3 As System.Windows.Forms.Button
+    Friend WithEvents EraseWell1 As System.Windows.Forms.Button
     Friend WithEvents SetWell7 As System.Windows.Forms.Button
     Friend WithEvents SetWell6 As System.Windows.Forms.Button
     Friend WithEvents SetWell5 As System.Windows.Forms.Button
@@ -905,7 +905,7 @@ Partial Class Devicepattern
     Friend WithEvents SetWell3 As System.Windows.Forms.Button
     Friend WithEvents SetWell2 As System.Windows.Forms.Button
     Friend WithEvents SetWell1 As System.Windows.Forms.Button
-    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents Ratefield As System.Windows.Forms.TextBox
     Friend WithEvents Timer7 As System.Windows.Forms.Timer
     Friend WithEvents wellboxarea1 As System.Windows.Forms.PictureBox
     Friend WithEvents wellboxarea2 As System.Windows.Forms.PictureBox

@@ -425,8 +425,8 @@ Public Class Devicepattern
     End Sub
 
     '-----------------------Unterstützungsleiste Buttons-----------
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Delawarr.Ratefield.Text = TextBox1.Text
+    Private Sub SetRadRate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetRadRate.Click
+        Delawarr.Ratefield.Text = Ratefield.Text
         ' Any choice other than Base 10 sets the rate in base 44.
         If Delawarr.Base10button.Checked = True Then Delawarr.Set_RadRate_Base10() Else Delawarr.Set_RadRate_Base44()
     End Sub
@@ -460,33 +460,31 @@ Public Class Devicepattern
         loadwell(7)
     End Sub
     '-----------------------Erase-wells-------------------------------
-    Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click
-        ' The x buttons are not numbered by well. Each Handles clause decides which well it
-        ' clears.
+    Private Sub EraseWell1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EraseWell1.Click
         erase_well(1)
     End Sub
 
-    Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
+    Private Sub EraseWell2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EraseWell2.Click
         erase_well(2)
     End Sub
 
-    Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button14.Click
+    Private Sub EraseWell3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EraseWell3.Click
         erase_well(3)
     End Sub
 
-    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
+    Private Sub EraseWell4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EraseWell4.Click
         erase_well(4)
     End Sub
 
-    Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click
+    Private Sub EraseWell5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EraseWell5.Click
         erase_well(5)
     End Sub
 
-    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
+    Private Sub EraseWell6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EraseWell6.Click
         erase_well(6)
     End Sub
 
-    Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
+    Private Sub EraseWell7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EraseWell7.Click
         erase_well(7)
     End Sub
 

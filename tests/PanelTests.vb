@@ -3,16 +3,16 @@ Public Class PanelTests
     Public Sub Set_RadRate_sets_both_panels_dials_in_base_10_and_base_44()
         Ui(Sub()
                Dim front As Delawarr = Forms.Delawarr, interior As Devicepattern = Forms.Devicepattern
-               interior.TextBox1.Text = "1234"
-               interior.Button1.PerformClick()
+               interior.Ratefield.Text = "1234"
+               interior.SetRadRate.PerformClick()
                Assert.Equal({"1", "2", "3", "4", "0"}, RadRate.Skip(1).Take(5))
                Assert.Equal(Knobpfad & "D03.gif", Delawarr_dial(3).ImageLocation)
                Assert.Equal(Knobpfad & "D00.gif", Delawarr_dial(5).ImageLocation)
                Assert.Equal(schaltzeichenpfad & "3.gif", Devicepattern_dial(3).ImageLocation)
                front.Base44button.Checked = True
                Pump(300)
-               interior.TextBox1.Text = "12-34"
-               interior.Button1.PerformClick()
+               interior.Ratefield.Text = "12-34"
+               interior.SetRadRate.PerformClick()
                Assert.Equal({"12", "34", "0"}, RadRate.Skip(1).Take(3))
                Assert.Equal(Knobpfad & "R34.gif", Delawarr_dial(2).ImageLocation)
                Assert.Equal(schaltzeichenpfad & "BP34.gif", Devicepattern_dial(2).ImageLocation)
@@ -24,8 +24,8 @@ Public Class PanelTests
     Public Sub Set_Well_loads_the_well_and_its_ticks_reset_the_dials_and_erase_it()
         Ui(Sub()
                Dim front As Delawarr = Forms.Delawarr, interior As Devicepattern = Forms.Devicepattern
-               interior.TextBox1.Text = "57"
-               interior.Button1.PerformClick()
+               interior.Ratefield.Text = "57"
+               interior.SetRadRate.PerformClick()
                Pump(300)
                front.bluecolour.Checked = True
                interior.SetWell3.PerformClick()
@@ -56,8 +56,8 @@ Public Class PanelTests
     Public Sub A_D_potency_takes_the_homoeopathic_path_and_shows_the_potentizer_bars_while_on_or_locked()
         Ui(Sub()
                Dim front As Delawarr = Forms.Delawarr, interior As Devicepattern = Forms.Devicepattern
-               interior.TextBox1.Text = "123D6"
-               interior.Button1.PerformClick()
+               interior.Ratefield.Text = "123D6"
+               interior.SetRadRate.PerformClick()
                Pump(300)
                ' The lock holds the potentizer on when the loading ends and when the well is erased.
                Click(front.Potentizer_lockbox)
@@ -72,12 +72,12 @@ Public Class PanelTests
                Assert.False(interior.Potentizer(3).Visible)
                Assert.True(interior.well_box(1).Visible)
                Assert.Equal("", front.Ratefield.Text)
-               interior.Button15.PerformClick()
+               interior.EraseWell1.PerformClick()
                Assert.False(interior.well_box(1).Visible Or front.well_patch(1).Visible)
                Assert.True(interior.Potentizer_Groundplate.Visible And interior.Potentizer_link.Visible And interior.Potentizer(2).Visible)
                Assert.Equal(potentizer_LED_on, front.Potentizer_LED.ImageLocation)
                Click(front.Potentizer_lockbox)
-               interior.Button15.PerformClick()
+               interior.EraseWell1.PerformClick()
                Assert.False(interior.Potentizer_Groundplate.Visible Or interior.Potentizer_link.Visible Or interior.Potentizer(1).Visible Or interior.Potentizer(2).Visible)
                Assert.Equal(potentizer_LED_off, front.Potentizer_LED.ImageLocation)
                front.Potency.Value = 0
@@ -93,7 +93,7 @@ Public Class PanelTests
                interior.SetWell4.PerformClick()
                Assert.Equal(Skinpfad & "labyrinth_green_filled.gif", interior.well_box(4).ImageLocation)
                Assert.False(front.well_patch(4).Visible)
-               interior.Button10.PerformClick()
+               interior.EraseWell4.PerformClick()
                Assert.False(interior.well_box(4).Visible Or interior.Well_Timer(4).Enabled)
                front.Areabutton.Checked = False
                front.whitecolour.Checked = True

@@ -34,7 +34,7 @@ Public Class ProgramModeTests
                Tick(front.Controltimer)
                Assert.Equal("Anna", Delawarr_well(1).Text)
                Assert.False(interior.Well_Timer(2).Enabled Or interior.Well_Timer(3).Enabled)
-               interior.Button15.PerformClick()
+               interior.EraseWell1.PerformClick()
                Assert.False(Delawarr_well(1).Visible)
                Tick(front.Controltimer)
                Assert.Equal("Ben", Delawarr_well(1).Text)
