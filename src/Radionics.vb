@@ -156,7 +156,6 @@ Public Class Radionics
     Private Sub Radionics_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
 
-        Dim persistmode As ToolStripManagerRenderMode = ToolStripManager.RenderMode
         ' Mono's System renderer draws no check marks, so it keeps its own renderer there.
         If Environment.OSVersion.Platform = PlatformID.Win32NT Then ToolStripManager.RenderMode = ToolStripManagerRenderMode.System
         Icon = My.Resources.Instrument_small
